@@ -120,7 +120,9 @@ Module Communications
     ''' <summary>
     ''' Blocks the calling thread for the given number of milliseconds.
     ''' </summary>
-    Public Declare Function Sleep Lib "kernel32.dll" (ByVal lngMilliseconds As Integer) As Integer
+    Public Sub Sleep(ByVal lngMilliseconds As Integer)
+        System.Threading.Thread.Sleep(lngMilliseconds)
+    End Sub
 
     Public Const Const_COLevelMin As Byte = 122
     Public Const Const_COLevelMax As Byte = 134
@@ -688,11 +690,11 @@ Module Communications
     ''' </summary>
     Public Function TuneConstant_GetOffsetValues(ByRef Type As Byte) As String
         Select Case Type
-            Case Constants.Constant.TuningFuelOffset
+            Case Constants.Fuel
                 Return ReadAddress("FFEC00", "2")
-            Case Constants.Constant.TuningSparkOffset
+            Case Constants.Spark
                 Return ReadAddress("FFEC02", "2")
-            Case Constants.Constant.TuningPhaseOffset
+            Case Constants.Phase
                 Return ReadAddress("FFEC04", "2")
             Case Else
                 Return "8080"
@@ -712,15 +714,15 @@ Module Communications
         Dim TempOffsetRight As Byte
         Try
             Select Case Type
-                Case Constants.Constant.TuningFuelOffset
+                Case Constants.Fuel
                     ECUReply = ReadAddress("FFEC00", "2")
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
-                    If Direction = Constants.Constant.UP Then
+                    If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Constant.DOWN Then
+                    ElseIf Direction = Constants.Substract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -748,15 +750,15 @@ Module Communications
                     ' just computed.
                     Return ReadAddress("FFEC00", "2")
 
-                Case Constants.Constant.TuningSparkOffset
+                Case Constants.Spark
                     ECUReply = ReadAddress("FFEC02", "2")
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
-                    If Direction = Constants.Constant.UP Then
+                    If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Constant.DOWN Then
+                    ElseIf Direction = Constants.Substract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -780,15 +782,15 @@ Module Communications
                     WriteAddress("FFEC02", Hex(TempOffsetLeft) & Hex(TempOffsetRight))
                     Return ReadAddress("FFEC02", "2")
 
-                Case Constants.Constant.TuningPhaseOffset
+                Case Constants.Phase
                     ECUReply = ReadAddress("FFEC04", "2")
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
-                    If Direction = Constants.Constant.UP Then
+                    If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Constant.DOWN Then
+                    ElseIf Direction = Constants.Substract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -827,13 +829,13 @@ Module Communications
     Public Function TuneConstant_OffsetReset(ByRef Type) As String
 
         Select Case Type
-            Case Constants.Constant.TuningFuelOffset
+            Case Constants.Fuel
                 WriteAddress("FFEC00", Hex(Constants.Constant.TuningFuelOffset_Default) & Hex(Constants.Constant.TuningFuelOffset_Default))
                 Return ReadAddress("FFEC00", "2")
-            Case Constants.Constant.TuningSparkOffset
+            Case Constants.Spark
                 WriteAddress("FFEC02", Hex(Constants.Constant.TuningSparkOffset_Default) & Hex(Constants.Constant.TuningSparkOffset_Default))
                 Return ReadAddress("FFEC02", "2")
-            Case Constants.Constant.TuningPhaseOffset
+            Case Constants.Phase
                 WriteAddress("FFEC04", Hex(Constants.Constant.TuningPhaseOffset_Default) & Hex(Constants.Constant.TuningPhaseOffset_Default))
                 Return ReadAddress("FFEC04", "2")
             Case Else

@@ -28,6 +28,8 @@ Module Logging
     Public Software_FileName_Realtime As String = "Realtime Log " & DateTime.Now.ToString("MMMM.dd.yyyy") & " " & DateTime.Now.ToString("HH.mm.ss tt") & ".txt"
     Private RealTimeLogName As String = MyDoc_Directory & Required_LogFiles & Software_FileName_Realtime
     Private DeBugStreamLogName As String = MyDoc_Directory & Required_LogFiles & Software_FileName_DeBug
+    ' The log folder must be there before the log file below is opened.
+    Private DeBugStream_Folder As DirectoryInfo = Directory.CreateDirectory(MyDoc_Directory & Required_LogFiles)
     ''' <summary>
     ''' Opened once when the module is first used. FileMode.Create empties the previous DeBug.txt at
     ''' every start, and FileShare.Read lets the file be viewed while the program runs.
@@ -55,6 +57,7 @@ Module Logging
             ' Messages starting with "E" are written even when debug logging is off.
             If Software_DeBug = True Or Message.StartsWith("E") = True Then
                 DeBugStreamLog.WriteLine(Message)
+                DeBugStreamLog.Flush()
             End If
         Catch ex As Exception
             ' After any write failure, general debug output stays off for the rest of the run. "E"

@@ -6,7 +6,7 @@ Partial Public Class Main
 #Region "BP Main"
 
 #Region "BP Load Event"
-    Private Sub BP_Main_Load(sender As Object, e As EventArgs)
+    Private Sub BP_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             'Code to load the software
             BP_StartUp()
@@ -32,7 +32,7 @@ Partial Public Class Main
 #End Region
 
 #Region "BP Form Close Event"
-    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closes the log file when the form closes.
         Log_STFClose()
     End Sub

@@ -436,6 +436,8 @@ Partial Public Class Main
                         MU_MapList_Text.Items.Add(TempFile.Name)
                     ElseIf Ext = ".cmap" Then
                         MU_MapList_Text.Items.Add(TempFile.Name)
+                    ElseIf Ext = ".s19" Then
+                        MU_MapList_Text.Items.Add(TempFile.Name)
                     End If
                 Next
             End If
@@ -460,32 +462,27 @@ Partial Public Class Main
 
             Select Case FileExt
                 Case "map"
-                    ' .map files are read as encrypted. The reader's own result is not used; the
-                    ' outcome is whatever CheckFile_MU_MapBuffer returns. An exception returns
-                    ' False.
-                    CheckFile_Map(FileName, True)
-                    If CheckFile_MU_MapBuffer() Then
+                    ' .map files are read as encrypted. The file passes only when the reader and
+                    ' CheckFile_MU_MapBuffer both succeed. An exception returns False.
+                    If CheckFile_Map(FileName, True) AndAlso CheckFile_MU_MapBuffer() Then
                         Return True
                     Else
                         Return False
                     End If
                 Case "s19"
-                    CheckFile_S19(FileName)
-                    If CheckFile_MU_MapBuffer() Then
+                    If CheckFile_S19(FileName) AndAlso CheckFile_MU_MapBuffer() Then
                         Return True
                     Else
                         Return False
                     End If
                 Case "bin"
-                    CheckFile_Bin(FileName)
-                    If CheckFile_MU_MapBuffer() Then
+                    If CheckFile_Bin(FileName) AndAlso CheckFile_MU_MapBuffer() Then
                         Return True
                     Else
                         Return False
                     End If
                 Case "cmap"
-                    CheckFile_Bin(FileName)
-                    If CheckFile_MU_MapBuffer() Then
+                    If CheckFile_Bin(FileName) AndAlso CheckFile_MU_MapBuffer() Then
                         Return True
                     Else
                         Return False

@@ -124,4 +124,27 @@ Partial Public Class Main
     Private Const MU_Header_RXV450 As String = "RXV 4.5"
     Private Const MU_Header_RXV550 As String = "RXV 5.5"
 #End Region
+
+    Public Sub New()
+        ' This call is required by the designer.
+        InitializeComponent()
+        'Software Info
+        BP_SoftwareName = My.Application.Info.ProductName
+        BP_SoftwareVersion = My.Application.Info.Version.ToString
+        'The active page sits where the designer placed the Bike Info page, the others are stored outside the window
+        BP_Header_Active_Positon = BikeInfo_Header.Location
+        BP_Header_Storage_Positon = New Point(BikeInfo_Header.Right + BikeInfo_Header.Left, BikeInfo_Header.Top)
+        'The window shows one page
+        BP_WindowSize_Default = New Size(BikeInfo_Header.Right + BikeInfo_Header.Left, BikeInfo_Header.Bottom + BikeInfo_Header.Left)
+        BP_ProgramWidthDefault = BP_WindowSize_Default.Width
+        BP_ProgramHeightDefault = BP_WindowSize_Default.Height
+        Me.ClientSize = BP_WindowSize_Default
+        'Screen magnification scales the page size by the display's DPI against 96 DPI (100 %)
+        Using G As Graphics = Me.CreateGraphics()
+            BP_ProgramWidth = CInt(BP_ProgramWidthDefault * G.DpiX / 96)
+            BP_ProgramHeight = CInt(BP_ProgramHeightDefault * G.DpiY / 96)
+        End Using
+        BP_ScreenWidth = Screen.PrimaryScreen.Bounds.Width
+        BP_ScreenHeight = Screen.PrimaryScreen.Bounds.Height
+    End Sub
 End Class
