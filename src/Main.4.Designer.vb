@@ -53,6 +53,7 @@ Partial Class Main
         Me.UploadInfo_Text.TabIndex = 328
         Me.UploadInfo_Text.TabStop = False
         Me.UploadInfo_Text.Text = ""
+        Me.KryptonGroupBox12.Panel.Controls.Add(Me.UploadInfo_Text)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.ButtonSpecAny1})
