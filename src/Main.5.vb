@@ -102,9 +102,11 @@ Partial Public Class Main
     End Function
 
     ''' <summary>
-    ''' Waits for the kernel's ACK (06) in steps of MU_ReadDelay ms, at most 250 steps.
+    ''' Sends one kernel packet (given as hex) and waits for its ACK (06) in steps of MU_ReadDelay
+    ''' ms, at most 250 steps.
     ''' </summary>
-    Private Function MU_WaitForAck() As Boolean
+    Private Function MU_SendPacket(ByVal HexPacket As String) As Boolean
+        CommandHex(HexPacket, False, True, True, 0)
         MU_SendWait = 0
         MU_Echo = ""
         While MU_Echo = "" And MU_SendWait < 250
@@ -120,8 +122,7 @@ Partial Public Class Main
     ''' </summary>
     Private Function StartFlash() As Boolean
         Try
-            CommandHex("45256A", False, True, True, 0)
-            Return MU_WaitForAck()
+            Return MU_SendPacket("45256A")
         Catch ex As Exception
             Log_Message("E      StartFlash Exception Error - " & ex.ToString)
             Return False
@@ -139,8 +140,7 @@ Partial Public Class Main
             MU_Upload_ProgressBar.Value = 0
             MU_Upload_ProgressBar.Maximum = Lines.Length
             For MU_LineNumber = 0 To Lines.Length - 1
-                CommandHex("5025" & Lines(MU_LineNumber), False, True, True, 0)
-                If Not MU_WaitForAck() Then
+                If Not MU_SendPacket("5025" & Lines(MU_LineNumber)) Then
                     Log_Message("E      UploadMap - Line " & (MU_LineNumber + 1) & " Not Acknowledged")
                     Return False
                 End If
@@ -159,8 +159,7 @@ Partial Public Class Main
     ''' </summary>
     Private Function FinalizeUpload() As Boolean
         Try
-            CommandHex("46256B", False, True, True, 0)
-            Return MU_WaitForAck()
+            Return MU_SendPacket("46256B")
         Catch ex As Exception
             Log_Message("E      FinalizeUpload Exception Error - " & ex.ToString)
             Return False

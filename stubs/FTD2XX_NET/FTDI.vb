@@ -58,13 +58,15 @@ Namespace FTD2XX_NET
         End Function
 
         Public Function GetSerialNumber(ByRef SerialNumber As String) As FT_STATUS
-            If Check() = FT_STATUS.FT_OK Then SerialNumber = EcuStandIn.Serial
-            Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status = FT_STATUS.FT_OK Then SerialNumber = EcuStandIn.Serial
+            Return Status
         End Function
 
         Public Function SetBaudRate(ByVal BaudRate As UInt32) As FT_STATUS
-            If Check() = FT_STATUS.FT_OK Then EcuStandIn.SetBaud(BaudRate)
-            Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status = FT_STATUS.FT_OK Then EcuStandIn.SetBaud(BaudRate)
+            Return Status
         End Function
 
         Public Function SetDataCharacteristics(ByVal DataBits As Byte, ByVal StopBits As Byte, ByVal Parity As Byte) As FT_STATUS
@@ -76,13 +78,15 @@ Namespace FTD2XX_NET
         End Function
 
         Public Function Purge(ByVal purgemask As UInt32) As FT_STATUS
-            If Check() = FT_STATUS.FT_OK And (purgemask And FT_PURGE.FT_PURGE_RX) <> 0 Then EcuStandIn.Output.Clear()
-            Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status = FT_STATUS.FT_OK And (purgemask And FT_PURGE.FT_PURGE_RX) <> 0 Then EcuStandIn.Output.Clear()
+            Return Status
         End Function
 
         Public Function Write(ByVal dataBuffer As Byte(), ByVal numBytesToWrite As Int32, ByRef numBytesWritten As UInt32) As FT_STATUS
             numBytesWritten = 0
-            If Check() <> FT_STATUS.FT_OK Then Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status <> FT_STATUS.FT_OK Then Return Status
             EcuStandIn.Receive(dataBuffer, numBytesToWrite)
             numBytesWritten = CUInt(numBytesToWrite)
             Return FT_STATUS.FT_OK
@@ -93,7 +97,8 @@ Namespace FTD2XX_NET
         ''' </summary>
         Public Function GetRxBytesAvailable(ByRef RxQueue As UInt32) As FT_STATUS
             RxQueue = 0
-            If Check() <> FT_STATUS.FT_OK Then Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status <> FT_STATUS.FT_OK Then Return Status
             EcuStandIn.HostReads()
             RxQueue = CUInt(EcuStandIn.Output.Count)
             Return FT_STATUS.FT_OK
@@ -101,7 +106,8 @@ Namespace FTD2XX_NET
 
         Public Function Read(ByVal dataBuffer As Byte(), ByVal numBytesToRead As UInt32, ByRef numBytesRead As UInt32) As FT_STATUS
             numBytesRead = 0
-            If Check() <> FT_STATUS.FT_OK Then Return Check()
+            Dim Status As FT_STATUS = Check()
+            If Status <> FT_STATUS.FT_OK Then Return Status
             While numBytesRead < numBytesToRead And EcuStandIn.Output.Count > 0
                 dataBuffer(numBytesRead) = EcuStandIn.Output.Dequeue()
                 numBytesRead += 1UI
