@@ -669,10 +669,9 @@ Module Communications
                     ConfirmWindow_CancelText = "Leave Settings"
                     Confirmation.ShowDialog()
                     If Confirmation.DialogResult = DialogResult.OK Then
-                        ' Rebuilds the first six bytes of the block in read order. Hex gives no
-                        ' leading zero, so each value must be 0x10 or more. Wheel pulses gets its
-                        ' own leading 0, so it must be below 0x10.
-                        WriteTuneConstants(Hex(Info.MinTPS) & Hex(Info.MaxTPS) & Hex(Corrections.COLevel) & Hex(Info.WheelSize) & "0" & Hex(Info.WheelPulses) & Hex(Corrections.InjectionOffset))
+                        ' Rebuilds the first six bytes of the block in read order, two hex
+                        ' characters each.
+                        WriteTuneConstants(Hex(Info.MinTPS).PadLeft(2, "0"c) & Hex(Info.MaxTPS).PadLeft(2, "0"c) & Hex(Corrections.COLevel).PadLeft(2, "0"c) & Hex(Info.WheelSize).PadLeft(2, "0"c) & Hex(Info.WheelPulses).PadLeft(2, "0"c) & Hex(Corrections.InjectionOffset).PadLeft(2, "0"c))
                     Else
                         LimitWarningGiven = True
                     End If
@@ -704,14 +703,14 @@ Module Communications
 
     ''' <summary>
     ''' Moves both bytes of one offset a step together, clamps each to that type's limits, writes
-    ''' them, and returns a fresh read from the unit. A step past 0 or 255 overflows the Byte and
-    ''' returns an empty string. A reply shorter than four characters also returns an empty string.
+    ''' them, and returns a fresh read from the unit. A reply shorter than four characters returns
+    ''' an empty string.
     ''' Any other Direction writes the current values back unchanged.
     ''' </summary>
     Public Function TuneConstant_AdjustTuneOffset(ByVal Type As Byte, ByVal Direction As Byte) As String
 
-        Dim TempOffsetLeft As Byte
-        Dim TempOffsetRight As Byte
+        Dim TempOffsetLeft As Integer
+        Dim TempOffsetRight As Integer
         Try
             Select Case Type
                 Case Constants.Fuel

@@ -53,10 +53,10 @@ Partial Public Class Main
                     WheelPulsesHexString = Hex(WheelPulses)
                 End If
 
-                ' Hex adds no leading zeros, so each field takes one or two characters depending
-                ' on its value. Example: MinTPS 32, MaxTPS 200, COLevel 10, WheelSize 100,
-                ' WheelPulses 5, FuelOffset 128 gives "20C8A64" & "05" & "80".
-                Dim TuneString As String = Hex(MinTPS) & Hex(MaxTPS) & Hex(COLevel) & Hex(WheelSize) & WheelPulsesHexString & Hex(FuelOffset)
+                ' Each field is two hex characters, padded like the wheel pulses. Example: MinTPS 32,
+                ' MaxTPS 200, COLevel 10, WheelSize 100, WheelPulses 5, FuelOffset 128 gives
+                ' "20C80A64" & "05" & "80".
+                Dim TuneString As String = Hex(MinTPS).PadLeft(2, "0"c) & Hex(MaxTPS).PadLeft(2, "0"c) & Hex(COLevel).PadLeft(2, "0"c) & Hex(WheelSize).PadLeft(2, "0"c) & WheelPulsesHexString & Hex(FuelOffset).PadLeft(2, "0"c)
 
                 WriteTuneConstants(TuneString)
                 ' Waits 300 ms after the write. The values are then read back from the device, so

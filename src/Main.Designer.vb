@@ -221,6 +221,7 @@ Partial Class Main
         '
         'ST_UploadMU_ReadDelay_TextBox
         '
+        Me.ST_UploadMU_ReadDelay_TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "MU_ReadDelay", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ST_UploadMU_ReadDelay_TextBox.Location = New System.Drawing.Point(141, 7)
         Me.ST_UploadMU_ReadDelay_TextBox.Mask = "##"
         Me.ST_UploadMU_ReadDelay_TextBox.Name = "ST_UploadMU_ReadDelay_TextBox"

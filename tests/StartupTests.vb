@@ -70,6 +70,13 @@ Public Class StartupTests
             Assert.Equal("15", Form.ST_UploadMU_ReadDelay_TextBox.Text)
             Assert.Equal("7", Form.ST_RealtimeRefreshRate_TextBox.Text)
             Form.ST_ProduceDeBugFile_CheckBox.Checked = True
+            ' Edited as a user edits them: emptied first (the settings keep their values), then typed.
+            For Each Box In {Form.ST_RealtimeRefreshRate_TextBox, Form.ST_UploadMU_ReadDelay_TextBox}
+                Box.Text = ""
+            Next
+            Assert.Equal(7, XV_Tuner.My.MySettings.Default.RealtimeRefreshRate)
+            Form.ST_RealtimeRefreshRate_TextBox.Text = "8"
+            Form.ST_UploadMU_ReadDelay_TextBox.Text = "35"
             Form.Close()
         End Using
         ' The program saves its settings when it shuts down.
@@ -77,8 +84,12 @@ Public Class StartupTests
         XV_Tuner.My.MySettings.Default.Reload()
         Using Form = StartMain()
             Assert.True(Form.ST_ProduceDeBugFile_CheckBox.Checked)
+            Assert.Equal("8", Form.ST_RealtimeRefreshRate_TextBox.Text)
+            Assert.Equal("35", Form.ST_UploadMU_ReadDelay_TextBox.Text)
+            Assert.Equal(CByte(35), Field(Form, "MU_ReadDelay"))
         End Using
         XV_Tuner.My.MySettings.Default.ProduceDeBugFile = False
+        XV_Tuner.My.MySettings.Default.MU_ReadDelay = 20
         XV_Tuner.My.MySettings.Default.Save()
     End Sub
 

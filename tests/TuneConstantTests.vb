@@ -70,6 +70,15 @@ Public Class TuneConstantTests
             Form.WheelPulse_Increase_Button.PerformClick()
             Form.WheelPulse_Increase_Button.PerformClick()
             Assert.Equal("0A", Memory(&H20804, 1))
+            ' A one-digit value keeps every field in its two characters: circumference 16 to 15.
+            Communications.WriteAddress("020803", "1005")
+            Form.BP_Info_Button.PerformClick()
+            Tick(Form)
+            Form.BP_TuneConstant_Button.PerformClick()
+            Form.WheelSize_Decrease_Button.PerformClick()
+            Assert.Equal("28D2810F057F", Memory(&H20800, 6))
+            Assert.Equal("15", Form.WheelSize_TextBox.Text)
+            Assert.Equal("5", Form.WheelPulse_TextBox.Text)
         End Using
     End Sub
 
@@ -87,15 +96,22 @@ Public Class TuneConstantTests
             Form.Offset_Phase_Down_Button.PerformClick()
             Assert.Equal("80805858E3E3", Memory(&HFFEC00, 6))
             Assert.Equal("0.0%", Form.Offset_FrontFuel_Label.Text)
+            ' Unset memory (FF) steps up to the limit instead of ending the program.
+            Communications.WriteAddress("FFEC00", "FFFF")
+            Form.Offset_Fuel_Up_Button.PerformClick()
+            Assert.Equal("8C8C", Memory(&HFFEC00, 2))
+            Assert.Equal("9.4%", Form.Offset_FrontFuel_Label.Text)
+            Assert.Equal("9.4%", Form.Offset_RearFuel_Label.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub OutOfRangeConstantsAreResetOrLeftAsTheUserChooses()
-        PlugIn("020800 10 D2 80 C8 05 80")
+        PlugIn("020800 14 D2 80 0A 05 80")
         Using Form = StartMain()
             Assert.StartsWith("Tune Constant Values Are Out Of Range", Confirm(Sub() Tick(Form)))
-            Assert.Equal("28D280C80580", Memory(&H20800, 6))
+            Assert.Equal("28D2800A0580", Memory(&H20800, 6))
+            Assert.Null(Confirm(Sub() Tick(Form)))
             PlugIn("020800 28 D2 80 C8 05 FF")
             InterfaceCable.CableCheck()
             Assert.StartsWith("Tune Constant Values Are Out Of Range", Confirm(Sub() Tick(Form), Ok:=False))

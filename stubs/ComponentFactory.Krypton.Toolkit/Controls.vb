@@ -271,10 +271,32 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
     End Class
 
+    ''' <summary>
+    ''' As on Windows: Text leaves out the prompt characters (Mono's keeps them), and a binding with
+    ''' formatting enabled, as the designer adds them, that cannot parse the text leaves its source
+    ''' as it was (Mono's Binding throws, and drops the formatting flag).
+    ''' </summary>
     Public Class KryptonMaskedTextBox
         Inherits MaskedTextBox
 
         Public ReadOnly Property StateCommon As New PaletteTripleRedirect
+
+        Public Overrides Property Text As String
+            Get
+                If Mask = "" Then Return MyBase.Text
+                Return MyBase.Text.Replace(PromptChar, "")
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            Try
+                MyBase.OnTextChanged(e)
+            Catch ex As ArgumentException When DataBindings.Count > 0
+            End Try
+        End Sub
 
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
