@@ -335,6 +335,7 @@ Module Communications
         Dim FaultNibbles(13) As String
 
         Info.FaultCodes = ""
+        Info.FaultsFound = False
 
         ECUReply = ReadAddress(Command_ECUFaults_Address, Command_ECUFaults_Bytes)
         Try
@@ -868,7 +869,7 @@ Module Communications
         ElseIf Baud = 57600 Then
             ECUReply = WriteAddress("FFFF81", "08")
         End If
-        If ECUReply = Command_OK Then InterfaceCable.CableSetup(CInt(Baud), False)
+        If ECUReply.StartsWith(Command_OK) Then InterfaceCable.CableSetup(CInt(Baud), False)
         Return ""
 
     End Function
@@ -912,8 +913,11 @@ Module Communications
                 End If
                 Realtime.StreamActive = True
                 ' ProcessRealtime returns the colon's index, and the 90 frame characters are
-                ' removed from there.
-                RealtimeDataStream = RealtimeDataStream.Remove(ProcessRealtime(RealtimeDataStream.ToString), 90)
+                ' removed from there. A read that brought only the header, or a part of the
+                ' first frame, leaves the buffer for the next read to complete.
+                If RealtimeDataStream.Length >= 90 Then
+                    RealtimeDataStream = RealtimeDataStream.Remove(ProcessRealtime(RealtimeDataStream.ToString), 90)
+                End If
             ElseIf RealtimeDataStream.Length > 92 Then
                 RealtimeDataStream = RealtimeDataStream.Remove(ProcessRealtime(RealtimeDataStream.ToString), 90)
             End If
@@ -941,7 +945,7 @@ Module Communications
 
         Try
             If data.StartsWith("::") = True Then
-                data.Remove(0, 1)
+                data = data.Remove(0, 1)
             End If
             ' InStr is 1-based and gives 0 when there is no colon. The result is stored in a Byte,
             ' so a missing colon (-1) or a colon past index 255 overflows and ends in the Catch
@@ -1203,7 +1207,7 @@ Module Communications
                     Return Reply
                 Else
                     If Reply.Length <> 0 Then
-                        Return Command_OK
+                        Return Reply
                     Else
                         Return ""
                     End If

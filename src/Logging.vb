@@ -139,16 +139,20 @@ Module Logging
 
     Public Sub Log_STFAddress(ByVal Message As String)
         Static STF_LogInitialised As Boolean = False
+        Static STF_LogLoaded As Boolean = False
         Dim ReceivedData As UInt16
         Dim ReceivedBytes(1) As Byte
         Dim ReceivedAddress As Byte
         Dim STF_LogOffset As UInteger
 
-        ' The template is loaded only once, on the first sample received.
+        ' The template is loaded only once, on the first sample received. When it could not be
+        ' loaded the channel offsets are not set, so no sample is stored. Each channel's region
+        ' holds 120000 bytes (60000 samples); once it is full, later samples are not stored.
         If STF_LogInitialised = False Then
-            Log_STFAddressInit()
+            STF_LogLoaded = Log_STFAddressInit()
             STF_LogInitialised = True
         End If
+        If STF_LogLoaded = False Or STFPostion >= 120000 Then Return
 
         Try
 
@@ -164,9 +168,10 @@ Module Logging
                 STF_LogOffset = STFAddressArray(ReceivedAddress) + STFPostion
                 STFLogByte(STF_LogOffset) = ReceivedBytes(0)
                 STFLogByte(STF_LogOffset + 1) = ReceivedBytes(1)
-                ' "/" is floating-point division here. The result is rounded to even when used as
-                ' an index, so 242335 / 2 = 121167.5 becomes 121168.
-                STFLog(STF_LogOffset / 2 + 1) = ReceivedData
+                ' Integer division, so a channel that starts at an odd offset still gives each
+                ' sample its own entry: 362367 \ 2 = 181183.
+                ReceivedData = ReceivedBytes(0) * 256 + ReceivedBytes(1)
+                STFLog(STF_LogOffset \ 2 + 1) = ReceivedData
 
                 ReceivedAddress += 1
 

@@ -223,7 +223,12 @@ Partial Public Class Main
                 MU_Read_ProgressBar.Maximum = &H20001
 
                 MU_ReadInfo_Text.Text = "Reading ECU"
-                Status = ReadFromECU(Form_SaveAs.Value_TextBox.Text, MU_Read_ProgressBar.Value)
+                Try
+                    Status = ReadFromECU(Form_SaveAs.Value_TextBox.Text, MU_Read_ProgressBar.Value)
+                Catch ex As Exception
+                    Log_Message("E      MU_ReadMap_Button_Click Exception Error - " & ex.ToString)
+                    Status = "Exception Error"
+                End Try
 
                 MU_ReadInfo_Text.Text = Status
             End If
@@ -363,6 +368,10 @@ Partial Public Class Main
                                     If FinalizeUpload() Then
                                         MU_Upload_ProgressBar.Value = 0
                                         MU_UploadInfo_Text.Text = "Upload Successful .. Cycle Key To Reboot ECU"
+                                    Else
+                                        MU_UploadInfo_Text.Text = "ERROR - Finalize Failed"
+                                        Log_Message("E      MapUploader_Upload - " & MU_UploadInfo_Text.Text)
+                                        Return False
                                     End If
                                 Else
                                     MU_UploadInfo_Text.Text = "ERROR - Upload Failed"
@@ -621,6 +630,9 @@ Partial Public Class Main
                     If Checksum_Byte = Checksum_Value Then
                         MU_MapBuffer &= Microsoft.VisualBasic.Mid(Line, 1, Line.Length - 2) & _
                                         Checksum_Value & vbCrLf
+                    Else
+                        StrRead.Close()
+                        Return False
                     End If
                 Else
                     StrRead.Close()
@@ -631,6 +643,7 @@ Partial Public Class Main
             Return True
         Catch ex As Exception
             Log_Message("E      CheckFile_Map Exception Error - " & ex.ToString)
+            If StrRead IsNot Nothing Then StrRead.Close()
             Return False
         End Try
 
@@ -722,7 +735,8 @@ Partial Public Class Main
                     Data_Length = CInt(Convert.ToUInt32((Microsoft.VisualBasic.Mid(Line, 3, 2)), 16) * 2 + 2)
                     If Line.Length = Data_Length + 2 Then
 
-                        Line_Address = Microsoft.VisualBasic.Mid(Line, 5, Line_Offset)
+                        ' Every rebuilt line carries an 8-char address, as S3 and .map lines do.
+                        Line_Address = Microsoft.VisualBasic.Mid(Line, 5, Line_Offset).PadLeft(8, "0"c)
 
                         CheckSum_Data = Microsoft.VisualBasic.Mid(Line, 5 + Line_Offset, Data_Length - Line_Offset - 4)
 
@@ -742,9 +756,8 @@ Partial Public Class Main
 
                                 ' Short data is padded with "FF" pairs up to 64 hex chars (32
                                 ' bytes). For example, 60 chars runs the loop for 0 and 2, adding
-                                ' 4 chars. The rebuilt line is address + 64 data + 2 checksum
-                                ' chars. That makes 74 chars only for an 8-char S3 address, and 74
-                                ' is the length CheckFile_MU_MapBuffer requires.
+                                ' 4 chars. The rebuilt line is the 8-char address + 64 data + 2
+                                ' checksum chars, the 74 chars CheckFile_MU_MapBuffer requires.
                                 If Not Line_Length = 64 Then
                                     For Data_Loop = 0 To 62 - Line_Length Step 2
                                         CheckSum_Data &= "FF"
@@ -759,8 +772,8 @@ Partial Public Class Main
                                 Next
 
                                 ' Records that are all FF after padding are not added to the
-                                ' buffer.
-                                If Not CheckSum_Data = "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" Then
+                                ' buffer, nor is the S0 header, which holds no flash data.
+                                If Not CheckSum_Data = "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" And Not Rec_Hdr = "S0" Then
                                     ' The rebuilt line gets the same "5025"-prefixed byte-add
                                     ' checksum as .map lines, so all formats reach
                                     ' CheckFile_MU_MapBuffer in one shape.

@@ -88,6 +88,12 @@ Public Class BikeInfoTests
         Using Form = StartMain()
             Form.BP_UploadMap_Button.PerformClick()
             Tick(Form)
+            ' A name the file system can't take gives the page back.
+            ReadMap(Form, "No/Such")
+            Assert.Equal("Exception Error", Form.MU_ReadInfo_Text.Text)
+            Assert.True(Form.BP_Info_Button.Enabled)
+            Assert.True(Form.Com_Timer.Enabled)
+            Tick(Form)
             Assert.True(ReadMap(Form, "FromEcu") > &H10000)
             Assert.Equal("Read Complete", Form.MU_ReadInfo_Text.Text)
             Assert.Equal(FTD2XX_NET.EcuStandIn.Peek(0, &H20000), File.ReadAllBytes(Path.Combine(Maps, "FromEcu.bin")))

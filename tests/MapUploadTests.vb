@@ -64,6 +64,15 @@ Public Class MapUploadTests
             Assert.True(Form.CheckFile(WriteMap("Good.map", Plain.Select(Function(L) Encryption.EncryptMessage(L)))))
             Assert.Equal(String.Join(vbCrLf, Plain) & vbCrLf, Field(Form, "MU_MapBuffer"))
             Assert.False(Form.CheckFile(WriteMap("Bad.map", {Encryption.EncryptMessage(Plain(0)), Encryption.EncryptMessage("00000020FF")})))
+            ' One line whose checksum does not match fails the whole map.
+            Assert.False(Form.CheckFile(WriteMap("Bad.map", {Plain(0), Plain(1).Substring(0, 72) & "00"}.Select(Function(L) Encryption.EncryptMessage(L)))))
+            ' A file that fails part way is let go: it can be written again at once.
+            Assert.False(Form.CheckFile(WriteMap("Short.map", {"x"})))
+            WriteMap("Short.map", Plain)
+
+            ' S1 and S2 records take 8-char addresses; the S0 header is no flash data.
+            Assert.True(Form.CheckFile(WriteMap("Records.s19", {"S00600004844521B", "S12300000102030405060708090A0B0C0D0E0F101112131415161718191A1B1C1D1E1F20CC", "S22400002028292A2B2C2D2E2F303132333435363738393A3B3C3D3E3F4041424344454647CB", "S9030000FC"})))
+            Assert.Equal(MapLine(0, Pattern(1)) & vbCrLf & MapLine(32, Pattern(40)) & vbCrLf, Field(Form, "MU_MapBuffer"))
         End Using
     End Sub
 

@@ -47,6 +47,10 @@ Public Class RealtimeTests
             TickUntilRpm(Form, "8000")
             Assert.Equal("3", Form.GearText.Text)
             Assert.Equal("Soft", Form.ActiveMapText.Text)
+            ' A frame behind a doubled colon is still decoded.
+            Dim Frame = Communications.Realtime.RawData
+            Communications.ProcessRealtime(":" & Frame.Substring(0, 5) & "0BB8" & Frame.Substring(9))
+            Assert.Equal("3000", CStr(Communications.Realtime.EngineRPM))
             Form.BP_Info_Button.PerformClick()
             Tick(Form)
             Assert.False(Communications.Realtime.StreamActive)
@@ -67,16 +71,32 @@ Public Class RealtimeTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Entries of the STF log; kept apart so the Logging module (which opens DeBug.txt) starts only
+    ''' after the bench empties HOME.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Shared Function StfEntries(ByVal Index As Integer, ByVal Count As Integer) As UShort()
+        Return Logging.STFLog.Skip(Index).Take(Count).ToArray
+    End Function
+
     <Fact>
     Public Sub StfLogHoldsWrdSamplesAtTheChannelOffsetsOnClose()
         Dim Form = OpenRealtimePage("ID WRD-2.00")
-        Tick(Form, 2)
+        Tick(Form, 3)
         Assert.Equal("1", Form.RT_FrontLambda_Text.Text)
+        ' Channel 4, the rear fuel, starts at the odd offset 362367: each sample has its own entry.
+        Assert.Equal(New UShort() {&H316, &H316, &H316}, StfEntries(362367 \ 2 + 1, 3))
+        ' A long session fills channel 1's region and stops there, short of channel 2's.
+        For i = 1 To 60020
+            Logging.Log_STFAddress(String.Concat(Enumerable.Repeat("AAAA", 31)))
+        Next
         Form.Close()
         Dim Stf = File.ReadAllBytes(Directory.GetFiles(Path.Combine(Home, "XV Tuner"), "XV Tuner Log *.stf").Single)
         ' Channel 1 is the RPM, channel 3 the front fuel; each sample is two bytes.
         Assert.Equal(New Byte() {&H5, &HAA, &H5, &HAA}, Stf.Skip(2260).Take(4))
         Assert.Equal(New Byte() {&H3, &H20}, Stf.Skip(242334).Take(2))
+        Assert.Equal(New Byte() {&H0, &H4}, Stf.Skip(122300).Take(2))
     End Sub
 
 End Class
