@@ -1189,8 +1189,9 @@ Module Communications
 
     ''' <summary>
     ''' The byte count is Data.Length \ 2, so Data must hold whole hex byte pairs. For example,
-    ''' Address FFFF81 with Data 0C gives :W00FFFF81010C followed by the checksum. Returns an empty
-    ''' string when there is no reply, when Data is shorter than two characters, or on an exception.
+    ''' Address FFFF81 with Data 0C gives :W00FFFF81010C followed by the checksum. Returns the reply
+    ''' as it came, which starts with :OK! when the unit took the write; an empty string when there
+    ''' is no reply, when Data is shorter than two characters, or on an exception.
     ''' </summary>
     Public Function WriteAddress(ByRef Address As String, ByVal Data As String) As String
 
@@ -1202,16 +1203,7 @@ Module Communications
                 Output.Append(CalulateAddress(Address, Data.Length \ 2))
                 Output.Append(Data)
                 Output.Append(CheckSumValue(Output.ToString))
-                Dim Reply As String = InterfaceCable.CommandASCII(Output.ToString, True, False, 16)
-                If Reply.StartsWith(Command_OK) Then
-                    Return Reply
-                Else
-                    If Reply.Length <> 0 Then
-                        Return Reply
-                    Else
-                        Return ""
-                    End If
-                End If
+                Return InterfaceCable.CommandASCII(Output.ToString, True, False, 16)
             Else
                 Return ""
             End If
