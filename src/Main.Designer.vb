@@ -1,659 +1,962 @@
 Partial Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
-        Me.KryptonTextBox1.Enabled = False
-        Me.KryptonTextBox1.Location = New System.Drawing.Point(129, 106)
-        Me.KryptonTextBox1.Name = "KryptonTextBox1"
-        Me.KryptonTextBox1.Size = New System.Drawing.Size(393, 26)
-        Me.KryptonTextBox1.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.KryptonTextBox1.StateCommon.Content.Color1 = System.Drawing.Color.Black
-        Me.KryptonTextBox1.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonTextBox1.TabIndex = 355
-        '
-        'StartAddressError_Label
-        '
-        Me.StartAddressError_Label.AutoSize = False
-        Me.StartAddressError_Label.Location = New System.Drawing.Point(238, 8)
-        Me.StartAddressError_Label.Name = "StartAddressError_Label"
-        Me.StartAddressError_Label.Size = New System.Drawing.Size(284, 27)
-        Me.StartAddressError_Label.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.StartAddressError_Label.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StartAddressError_Label.TabIndex = 354
-        Me.StartAddressError_Label.Values.Text = "StartAddressError_Label"
-        Me.StartAddressError_Label.Visible = False
-        '
-        'ByteReadError_Label
-        '
-        Me.ByteReadError_Label.AutoSize = False
-        Me.ByteReadError_Label.Location = New System.Drawing.Point(238, 41)
-        Me.ByteReadError_Label.Name = "ByteReadError_Label"
-        Me.ByteReadError_Label.Size = New System.Drawing.Size(284, 27)
-        Me.ByteReadError_Label.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ByteReadError_Label.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ByteReadError_Label.TabIndex = 353
-        Me.ByteReadError_Label.Values.Text = "ByteReadError_Label"
-        Me.ByteReadError_Label.Visible = False
-        '
-        'Reply_Small_TextBox
-        '
-        Me.Reply_Small_TextBox.Enabled = False
-        Me.Reply_Small_TextBox.Location = New System.Drawing.Point(129, 74)
-        Me.Reply_Small_TextBox.Name = "Reply_Small_TextBox"
-        Me.Reply_Small_TextBox.Size = New System.Drawing.Size(619, 26)
-        Me.Reply_Small_TextBox.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.Reply_Small_TextBox.StateCommon.Content.Color1 = System.Drawing.Color.Black
-        Me.Reply_Small_TextBox.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Reply_Small_TextBox.TabIndex = 352
-        '
-        'BytesToRead_TextBox
-        '
-        Me.BytesToRead_TextBox.Enabled = False
-        Me.BytesToRead_TextBox.Location = New System.Drawing.Point(129, 41)
-        Me.BytesToRead_TextBox.MaxLength = 3
-        Me.BytesToRead_TextBox.Name = "BytesToRead_TextBox"
-        Me.BytesToRead_TextBox.Size = New System.Drawing.Size(103, 26)
-        Me.BytesToRead_TextBox.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.BytesToRead_TextBox.StateCommon.Content.Color1 = System.Drawing.Color.Black
-        Me.BytesToRead_TextBox.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BytesToRead_TextBox.TabIndex = 351
-        '
-        'KryptonLabel29
-        '
-        Me.KryptonLabel29.AutoSize = False
-        Me.KryptonLabel29.Location = New System.Drawing.Point(4, 41)
-        Me.KryptonLabel29.Name = "KryptonLabel29"
-        Me.KryptonLabel29.Size = New System.Drawing.Size(120, 27)
-        Me.KryptonLabel29.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel29.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel29.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel29.TabIndex = 350
-        Me.KryptonLabel29.Values.Text = "Bytes To Read"
-        '
-        'PollAddress_Button
-        '
-        Me.PollAddress_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
-        Me.PollAddress_Button.Enabled = False
-        Me.PollAddress_Button.Location = New System.Drawing.Point(528, 41)
-        Me.PollAddress_Button.Name = "PollAddress_Button"
-        Me.PollAddress_Button.Size = New System.Drawing.Size(220, 27)
-        Me.PollAddress_Button.StateCommon.Back.Color1 = System.Drawing.Color.LightGray
-        Me.PollAddress_Button.StateCommon.Back.Color2 = System.Drawing.Color.LightGray
-        Me.PollAddress_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.PollAddress_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.PollAddress_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.PollAddress_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PollAddress_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
-        Me.PollAddress_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.PollAddress_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
-        Me.PollAddress_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
-        Me.PollAddress_Button.TabIndex = 349
-        Me.PollAddress_Button.TabStop = False
-        Me.PollAddress_Button.Values.Text = "Poll Address"
-        '
-        'ReadAddress_Button
-        '
-        Me.ReadAddress_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
-        Me.ReadAddress_Button.Enabled = False
-        Me.ReadAddress_Button.Location = New System.Drawing.Point(528, 8)
-        Me.ReadAddress_Button.Name = "ReadAddress_Button"
-        Me.ReadAddress_Button.Size = New System.Drawing.Size(220, 27)
-        Me.ReadAddress_Button.StateCommon.Back.Color1 = System.Drawing.Color.LightGray
-        Me.ReadAddress_Button.StateCommon.Back.Color2 = System.Drawing.Color.LightGray
-        Me.ReadAddress_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.ReadAddress_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.ReadAddress_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ReadAddress_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ReadAddress_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
-        Me.ReadAddress_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.ReadAddress_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
-        Me.ReadAddress_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
-        Me.ReadAddress_Button.TabIndex = 348
-        Me.ReadAddress_Button.TabStop = False
-        Me.ReadAddress_Button.Values.Text = "Read Address"
-        '
-        'KryptonLabel32
-        '
-        Me.KryptonLabel32.AutoSize = False
-        Me.KryptonLabel32.Location = New System.Drawing.Point(7, 8)
-        Me.KryptonLabel32.Name = "KryptonLabel32"
-        Me.KryptonLabel32.Size = New System.Drawing.Size(116, 27)
-        Me.KryptonLabel32.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel32.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel32.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel32.TabIndex = 347
-        Me.KryptonLabel32.Values.Text = "Read Address"
-        '
-        'StartAddress_TextBox
-        '
-        Me.StartAddress_TextBox.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.StartAddress_TextBox.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
-        Me.StartAddress_TextBox.Enabled = False
-        Me.StartAddress_TextBox.Location = New System.Drawing.Point(129, 8)
-        Me.StartAddress_TextBox.MaxLength = 8
-        Me.StartAddress_TextBox.Name = "StartAddress_TextBox"
-        Me.StartAddress_TextBox.Size = New System.Drawing.Size(103, 26)
-        Me.StartAddress_TextBox.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.StartAddress_TextBox.StateCommon.Content.Color1 = System.Drawing.Color.Black
-        Me.StartAddress_TextBox.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StartAddress_TextBox.TabIndex = 346
-        '
-        'KryptonLabel26
-        '
-        Me.KryptonLabel26.AutoSize = False
-        Me.KryptonLabel26.Location = New System.Drawing.Point(2, 74)
-        Me.KryptonLabel26.Name = "KryptonLabel26"
-        Me.KryptonLabel26.Size = New System.Drawing.Size(121, 26)
-        Me.KryptonLabel26.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel26.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel26.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel26.TabIndex = 345
-        Me.KryptonLabel26.TabStop = False
-        Me.KryptonLabel26.Values.Text = "ECU Reply"
-        '
-        'KryptonGroupBox11
-        '
-        Me.KryptonGroupBox11.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox11.Location = New System.Drawing.Point(517, 4)
-        Me.KryptonGroupBox11.Name = "KryptonGroupBox11"
-        '
-        'KryptonGroupBox11.Panel
-        '
-        Me.KryptonGroupBox11.Panel.Controls.Add(Me.KryptonCheckBox2)
-        Me.KryptonGroupBox11.Panel.Controls.Add(Me.KryptonCheckBox1)
-        Me.KryptonGroupBox11.Panel.Controls.Add(Me.ST_UploadMU_ReadDelay_TextBox)
-        Me.KryptonGroupBox11.Panel.Controls.Add(Me.KryptonLabel15)
-        Me.KryptonGroupBox11.Size = New System.Drawing.Size(247, 175)
-        Me.KryptonGroupBox11.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox11.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox11.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox11.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.KryptonGroupBox11.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox11.TabIndex = 324
-        Me.KryptonGroupBox11.Text = "Upload Settings"
-        Me.KryptonGroupBox11.Values.Heading = "Upload Settings"
-        '
-        'KryptonCheckBox2
-        '
-        Me.KryptonCheckBox2.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.KryptonCheckBox2.Checked = My.MySettings.Default.CheckForUpdate
-        Me.KryptonCheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "CheckForUpdate", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.KryptonCheckBox2.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.KryptonCheckBox2.Location = New System.Drawing.Point(73, 70)
-        Me.KryptonCheckBox2.Name = "KryptonCheckBox2"
-        Me.KryptonCheckBox2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.KryptonCheckBox2.Size = New System.Drawing.Size(167, 23)
-        Me.KryptonCheckBox2.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonCheckBox2.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonCheckBox2.TabIndex = 343
-        Me.KryptonCheckBox2.TabStop = False
-        Me.KryptonCheckBox2.Text = "Filter Custom Maps"
-        Me.KryptonCheckBox2.Values.Text = "Filter Custom Maps"
-        Me.KryptonCheckBox2.Visible = False
-        '
-        'KryptonCheckBox1
-        '
-        Me.KryptonCheckBox1.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.KryptonCheckBox1.Checked = My.MySettings.Default.CheckForUpdate
-        Me.KryptonCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "CheckForUpdate", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.KryptonCheckBox1.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.KryptonCheckBox1.Location = New System.Drawing.Point(134, 41)
-        Me.KryptonCheckBox1.Name = "KryptonCheckBox1"
-        Me.KryptonCheckBox1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.KryptonCheckBox1.Size = New System.Drawing.Size(106, 23)
-        Me.KryptonCheckBox1.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonCheckBox1.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonCheckBox1.TabIndex = 342
-        Me.KryptonCheckBox1.TabStop = False
-        Me.KryptonCheckBox1.Text = "Filter Maps"
-        Me.KryptonCheckBox1.Values.Text = "Filter Maps"
-        Me.KryptonCheckBox1.Visible = False
-        '
-        'ST_UploadMU_ReadDelay_TextBox
-        '
-        Me.ST_UploadMU_ReadDelay_TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "MU_ReadDelay", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_UploadMU_ReadDelay_TextBox.Location = New System.Drawing.Point(141, 7)
-        Me.ST_UploadMU_ReadDelay_TextBox.Mask = "##"
-        Me.ST_UploadMU_ReadDelay_TextBox.Name = "ST_UploadMU_ReadDelay_TextBox"
-        Me.ST_UploadMU_ReadDelay_TextBox.Size = New System.Drawing.Size(99, 27)
-        Me.ST_UploadMU_ReadDelay_TextBox.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.ST_UploadMU_ReadDelay_TextBox.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
-        Me.ST_UploadMU_ReadDelay_TextBox.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_UploadMU_ReadDelay_TextBox.TabIndex = 338
-        Me.ST_UploadMU_ReadDelay_TextBox.Text = My.MySettings.Default.MU_ReadDelay
-        Me.ST_UploadMU_ReadDelay_TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        '
-        'KryptonLabel15
-        '
-        Me.KryptonLabel15.AutoSize = False
-        Me.KryptonLabel15.Location = New System.Drawing.Point(14, 7)
-        Me.KryptonLabel15.Name = "KryptonLabel15"
-        Me.KryptonLabel15.Size = New System.Drawing.Size(121, 26)
-        Me.KryptonLabel15.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel15.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel15.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel15.TabIndex = 336
-        Me.KryptonLabel15.TabStop = False
-        Me.KryptonLabel15.Values.Text = "Read Delay"
-        '
-        'KryptonGroupBox10
-        '
-        Me.KryptonGroupBox10.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox10.Location = New System.Drawing.Point(262, 4)
-        Me.KryptonGroupBox10.Name = "KryptonGroupBox10"
-        '
-        'KryptonGroupBox10.Panel
-        '
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonRadioButton1)
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonRadioButton2)
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.ST_RelatimeLogToFile_CheckBox)
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.ST_RealtimeRefreshRate_TextBox)
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonLabel28)
-        Me.KryptonGroupBox10.Size = New System.Drawing.Size(247, 175)
-        Me.KryptonGroupBox10.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox10.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox10.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox10.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.KryptonGroupBox10.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox10.TabIndex = 323
-        Me.KryptonGroupBox10.Text = "Realtime Log Settings"
-        Me.KryptonGroupBox10.Values.Heading = "Realtime Log Settings"
-        '
-        'KryptonRadioButton1
-        '
-        Me.KryptonRadioButton1.CheckPosition = ComponentFactory.Krypton.Toolkit.VisualOrientation.Right
-        Me.KryptonRadioButton1.Enabled = False
-        Me.KryptonRadioButton1.Location = New System.Drawing.Point(98, 94)
-        Me.KryptonRadioButton1.Name = "KryptonRadioButton1"
-        Me.KryptonRadioButton1.Size = New System.Drawing.Size(142, 23)
-        Me.KryptonRadioButton1.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonRadioButton1.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonRadioButton1.TabIndex = 345
-        Me.KryptonRadioButton1.Values.Text = "Log To STF File"
-        Me.KryptonRadioButton1.Visible = False
-        '
-        'KryptonRadioButton2
-        '
-        Me.KryptonRadioButton2.Checked = True
-        Me.KryptonRadioButton2.CheckPosition = ComponentFactory.Krypton.Toolkit.VisualOrientation.Right
-        Me.KryptonRadioButton2.Enabled = False
-        Me.KryptonRadioButton2.Location = New System.Drawing.Point(98, 65)
-        Me.KryptonRadioButton2.Name = "KryptonRadioButton2"
-        Me.KryptonRadioButton2.Size = New System.Drawing.Size(142, 23)
-        Me.KryptonRadioButton2.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonRadioButton2.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonRadioButton2.TabIndex = 344
-        Me.KryptonRadioButton2.Values.Text = "Log To Text File"
-        Me.KryptonRadioButton2.Visible = False
-        '
-        'ST_RelatimeLogToFile_CheckBox
-        '
-        Me.ST_RelatimeLogToFile_CheckBox.Checked = My.MySettings.Default.RealtimeLogToFile
-        Me.ST_RelatimeLogToFile_CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "RealtimeLogToFile", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_RelatimeLogToFile_CheckBox.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.ST_RelatimeLogToFile_CheckBox.Location = New System.Drawing.Point(63, 36)
-        Me.ST_RelatimeLogToFile_CheckBox.Name = "ST_RelatimeLogToFile_CheckBox"
-        Me.ST_RelatimeLogToFile_CheckBox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.ST_RelatimeLogToFile_CheckBox.Size = New System.Drawing.Size(177, 23)
-        Me.ST_RelatimeLogToFile_CheckBox.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ST_RelatimeLogToFile_CheckBox.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_RelatimeLogToFile_CheckBox.TabIndex = 341
-        Me.ST_RelatimeLogToFile_CheckBox.TabStop = False
-        Me.ST_RelatimeLogToFile_CheckBox.Text = "Log Realtime To File"
-        Me.ST_RelatimeLogToFile_CheckBox.Values.Text = "Log Realtime To File"
-        Me.ST_RelatimeLogToFile_CheckBox.Visible = False
-        '
-        'ST_RealtimeRefreshRate_TextBox
-        '
-        Me.ST_RealtimeRefreshRate_TextBox.AllowPromptAsInput = False
-        Me.ST_RealtimeRefreshRate_TextBox.BeepOnError = True
-        Me.ST_RealtimeRefreshRate_TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "RealtimeRefreshRate", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_RealtimeRefreshRate_TextBox.Location = New System.Drawing.Point(191, 7)
-        Me.ST_RealtimeRefreshRate_TextBox.Mask = "90"
-        Me.ST_RealtimeRefreshRate_TextBox.Name = "ST_RealtimeRefreshRate_TextBox"
-        Me.ST_RealtimeRefreshRate_TextBox.Size = New System.Drawing.Size(49, 27)
-        Me.ST_RealtimeRefreshRate_TextBox.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.ST_RealtimeRefreshRate_TextBox.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
-        Me.ST_RealtimeRefreshRate_TextBox.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_RealtimeRefreshRate_TextBox.TabIndex = 340
-        Me.ST_RealtimeRefreshRate_TextBox.Text = My.MySettings.Default.RealtimeRefreshRate
-        Me.ST_RealtimeRefreshRate_TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        '
-        'KryptonLabel28
-        '
-        Me.KryptonLabel28.AutoSize = False
-        Me.KryptonLabel28.Location = New System.Drawing.Point(14, 7)
-        Me.KryptonLabel28.Name = "KryptonLabel28"
-        Me.KryptonLabel28.Size = New System.Drawing.Size(171, 26)
-        Me.KryptonLabel28.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel28.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel28.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel28.TabIndex = 339
-        Me.KryptonLabel28.TabStop = False
-        Me.KryptonLabel28.Values.Text = "Screen Refresh Rate"
-        '
-        'KryptonGroupBox6
-        '
-        Me.KryptonGroupBox6.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox6.Location = New System.Drawing.Point(9, 4)
-        Me.KryptonGroupBox6.Name = "KryptonGroupBox6"
-        '
-        'KryptonGroupBox6.Panel
-        '
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.ST_CheckForUpdate_Button)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.ST_ProduceDeBugFile_CheckBox)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.ST_CableSerial_Text)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.KryptonLabel24)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.ST_AutoUpdate_Checkbox)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.ST_SoftwareVer_Text)
-        Me.KryptonGroupBox6.Panel.Controls.Add(Me.KryptonLabel18)
-        Me.KryptonGroupBox6.Size = New System.Drawing.Size(247, 175)
-        Me.KryptonGroupBox6.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox6.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox6.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox6.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.KryptonGroupBox6.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox6.TabIndex = 322
-        Me.KryptonGroupBox6.Text = "Program Settings"
-        Me.KryptonGroupBox6.Values.Heading = "Program Settings"
-        '
-        'ST_CheckForUpdate_Button
-        '
-        Me.ST_CheckForUpdate_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
-        Me.ST_CheckForUpdate_Button.Location = New System.Drawing.Point(4, 103)
-        Me.ST_CheckForUpdate_Button.Name = "ST_CheckForUpdate_Button"
-        Me.ST_CheckForUpdate_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Silver
-        Me.ST_CheckForUpdate_Button.Size = New System.Drawing.Size(234, 36)
-        Me.ST_CheckForUpdate_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.ST_CheckForUpdate_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.ST_CheckForUpdate_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ST_CheckForUpdate_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_CheckForUpdate_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
-        Me.ST_CheckForUpdate_Button.StateCommon.Content.ShortText.TextV = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
-        Me.ST_CheckForUpdate_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
-        Me.ST_CheckForUpdate_Button.StateNormal.Back.Color2 = System.Drawing.Color.Silver
-        Me.ST_CheckForUpdate_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
-        Me.ST_CheckForUpdate_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.ST_CheckForUpdate_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
-        Me.ST_CheckForUpdate_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
-        Me.ST_CheckForUpdate_Button.TabIndex = 350
-        Me.ST_CheckForUpdate_Button.TabStop = False
-        Me.ST_CheckForUpdate_Button.Values.Text = "Check For Update"
-        '
-        'ST_ProduceDeBugFile_CheckBox
-        '
-        Me.ST_ProduceDeBugFile_CheckBox.Checked = My.MySettings.Default.ProduceDeBugFile
-        Me.ST_ProduceDeBugFile_CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "ProduceDeBugFile", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_ProduceDeBugFile_CheckBox.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.ST_ProduceDeBugFile_CheckBox.Location = New System.Drawing.Point(62, 7)
-        Me.ST_ProduceDeBugFile_CheckBox.Name = "ST_ProduceDeBugFile_CheckBox"
-        Me.ST_ProduceDeBugFile_CheckBox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.ST_ProduceDeBugFile_CheckBox.Size = New System.Drawing.Size(170, 23)
-        Me.ST_ProduceDeBugFile_CheckBox.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ST_ProduceDeBugFile_CheckBox.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_ProduceDeBugFile_CheckBox.TabIndex = 344
-        Me.ST_ProduceDeBugFile_CheckBox.TabStop = False
-        Me.ST_ProduceDeBugFile_CheckBox.Text = "Produce Debug File"
-        Me.ST_ProduceDeBugFile_CheckBox.Values.Text = "Produce Debug File"
-        '
-        'ST_CableSerial_Text
-        '
-        Me.ST_CableSerial_Text.Location = New System.Drawing.Point(135, 73)
-        Me.ST_CableSerial_Text.Name = "ST_CableSerial_Text"
-        Me.ST_CableSerial_Text.Size = New System.Drawing.Size(99, 26)
-        Me.ST_CableSerial_Text.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.ST_CableSerial_Text.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
-        Me.ST_CableSerial_Text.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_CableSerial_Text.TabIndex = 343
-        Me.ST_CableSerial_Text.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        '
-        'KryptonLabel24
-        '
-        Me.KryptonLabel24.AutoSize = False
-        Me.KryptonLabel24.Location = New System.Drawing.Point(8, 73)
-        Me.KryptonLabel24.Name = "KryptonLabel24"
-        Me.KryptonLabel24.Size = New System.Drawing.Size(121, 26)
-        Me.KryptonLabel24.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel24.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel24.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel24.TabIndex = 342
-        Me.KryptonLabel24.TabStop = False
-        Me.KryptonLabel24.Values.Text = "Cable Serial"
-        '
-        'ST_AutoUpdate_Checkbox
-        '
-        Me.ST_AutoUpdate_Checkbox.Checked = My.MySettings.Default.CheckForUpdate
-        Me.ST_AutoUpdate_Checkbox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ST_AutoUpdate_Checkbox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "CheckForUpdate", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_AutoUpdate_Checkbox.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.ST_AutoUpdate_Checkbox.Location = New System.Drawing.Point(62, 108)
-        Me.ST_AutoUpdate_Checkbox.Name = "ST_AutoUpdate_Checkbox"
-        Me.ST_AutoUpdate_Checkbox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.ST_AutoUpdate_Checkbox.Size = New System.Drawing.Size(166, 23)
-        Me.ST_AutoUpdate_Checkbox.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ST_AutoUpdate_Checkbox.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_AutoUpdate_Checkbox.TabIndex = 341
-        Me.ST_AutoUpdate_Checkbox.TabStop = False
-        Me.ST_AutoUpdate_Checkbox.Text = "Check For Updates"
-        Me.ST_AutoUpdate_Checkbox.Values.Text = "Check For Updates"
-        Me.ST_AutoUpdate_Checkbox.Visible = False
-        '
-        'ST_SoftwareVer_Text
-        '
-        Me.ST_SoftwareVer_Text.Location = New System.Drawing.Point(135, 41)
-        Me.ST_SoftwareVer_Text.Name = "ST_SoftwareVer_Text"
-        Me.ST_SoftwareVer_Text.Size = New System.Drawing.Size(99, 26)
-        Me.ST_SoftwareVer_Text.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.ST_SoftwareVer_Text.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
-        Me.ST_SoftwareVer_Text.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_SoftwareVer_Text.TabIndex = 340
-        Me.ST_SoftwareVer_Text.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        '
-        'KryptonLabel18
-        '
-        Me.KryptonLabel18.AutoSize = False
-        Me.KryptonLabel18.Location = New System.Drawing.Point(8, 41)
-        Me.KryptonLabel18.Name = "KryptonLabel18"
-        Me.KryptonLabel18.Size = New System.Drawing.Size(121, 26)
-        Me.KryptonLabel18.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonLabel18.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.KryptonLabel18.StateCommon.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Far
-        Me.KryptonLabel18.TabIndex = 339
-        Me.KryptonLabel18.TabStop = False
-        Me.KryptonLabel18.Values.Text = "Software Ver."
-        '
-        'MapUploader_Header
-        '
-        Me.MapUploader_Header.CollapseTarget = ComponentFactory.Krypton.Toolkit.HeaderGroupCollapsedTarget.CollapsedToBoth
-        Me.MapUploader_Header.HeaderVisibleSecondary = False
-        Me.MapUploader_Header.Location = New System.Drawing.Point(816, 836)
-        Me.MapUploader_Header.Name = "MapUploader_Header"
-        '
-        'MapUploader_Header.Panel
-        '
-        Me.MapUploader_Header.Panel.Controls.Add(Me.KryptonGroupBox23)
-        Me.MapUploader_Header.Panel.Controls.Add(Me.KryptonGroupBox14)
-        Me.MapUploader_Header.Panel.Controls.Add(Me.KryptonGroupBox13)
-        Me.MapUploader_Header.Panel.Controls.Add(Me.KryptonGroupBox12)
-        Me.MapUploader_Header.Size = New System.Drawing.Size(774, 389)
-        Me.MapUploader_Header.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.MapUploader_Header.StateCommon.HeaderPrimary.Back.Color1 = System.Drawing.Color.Gainsboro
-        Me.MapUploader_Header.StateCommon.HeaderPrimary.Back.Color2 = System.Drawing.Color.Silver
-        Me.MapUploader_Header.StateCommon.HeaderPrimary.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.MapUploader_Header.TabIndex = 269
-        Me.MapUploader_Header.ValuesPrimary.Heading = "Upload Map"
-        Me.MapUploader_Header.ValuesPrimary.Image = Nothing
-        Me.MapUploader_Header.ValuesSecondary.Heading = ""
-        '
-        'KryptonGroupBox23
-        '
-        Me.KryptonGroupBox23.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox23.Location = New System.Drawing.Point(262, 98)
-        Me.KryptonGroupBox23.Name = "KryptonGroupBox23"
-        '
-        'KryptonGroupBox23.Panel
-        '
-        Me.KryptonGroupBox23.Panel.Controls.Add(Me.MU_ReadInfo_Text)
-        Me.KryptonGroupBox23.Panel.Controls.Add(Me.MU_Read_ProgressBar)
-        Me.KryptonGroupBox23.Panel.Controls.Add(Me.MU_ReadMap_Button)
-        Me.KryptonGroupBox23.Size = New System.Drawing.Size(502, 93)
-        Me.KryptonGroupBox23.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox23.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox23.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox23.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.KryptonGroupBox23.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox23.TabIndex = 325
-        Me.KryptonGroupBox23.Text = "Read Map From ECU"
-        Me.KryptonGroupBox23.Values.Heading = "Read Map From ECU"
-        '
-        'MU_ReadInfo_Text
-        '
-        Me.MU_ReadInfo_Text.Location = New System.Drawing.Point(5, 34)
-        Me.MU_ReadInfo_Text.Multiline = False
-        Me.MU_ReadInfo_Text.Name = "MU_ReadInfo_Text"
-        Me.MU_ReadInfo_Text.Size = New System.Drawing.Size(241, 26)
-        Me.MU_ReadInfo_Text.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.MU_ReadInfo_Text.StateCommon.Border.Draw = ComponentFactory.Krypton.Toolkit.InheritBool.[False]
-        Me.MU_ReadInfo_Text.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_ReadInfo_Text.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
-        Me.MU_ReadInfo_Text.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MU_ReadInfo_Text.TabIndex = 332
-        Me.MU_ReadInfo_Text.TabStop = False
-        Me.MU_ReadInfo_Text.Text = ""
-        '
-        'MU_Read_ProgressBar
-        '
-        Me.MU_Read_ProgressBar.Location = New System.Drawing.Point(5, 6)
-        Me.MU_Read_ProgressBar.Name = "MU_Read_ProgressBar"
-        Me.MU_Read_ProgressBar.Size = New System.Drawing.Size(488, 23)
-        Me.MU_Read_ProgressBar.TabIndex = 331
-        '
-        'MU_ReadMap_Button
-        '
-        Me.MU_ReadMap_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
-        Me.MU_ReadMap_Button.Location = New System.Drawing.Point(252, 35)
-        Me.MU_ReadMap_Button.Name = "MU_ReadMap_Button"
-        Me.MU_ReadMap_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Silver
-        Me.MU_ReadMap_Button.Size = New System.Drawing.Size(241, 25)
-        Me.MU_ReadMap_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_ReadMap_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_ReadMap_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.MU_ReadMap_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MU_ReadMap_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
-        Me.MU_ReadMap_Button.StateNormal.Back.Color2 = System.Drawing.Color.Silver
-        Me.MU_ReadMap_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
-        Me.MU_ReadMap_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.MU_ReadMap_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
-        Me.MU_ReadMap_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
-        Me.MU_ReadMap_Button.TabIndex = 328
-        Me.MU_ReadMap_Button.TabStop = False
-        Me.MU_ReadMap_Button.Values.Text = "Read Map From ECU"
-        '
-        'KryptonGroupBox14
-        '
-        Me.KryptonGroupBox14.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox14.Location = New System.Drawing.Point(9, 4)
-        Me.KryptonGroupBox14.Name = "KryptonGroupBox14"
-        '
-        'KryptonGroupBox14.Panel
-        '
-        Me.KryptonGroupBox14.Panel.Controls.Add(Me.MU_MapList_Text)
-        Me.KryptonGroupBox14.Size = New System.Drawing.Size(247, 351)
-        Me.KryptonGroupBox14.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox14.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox14.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox14.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.KryptonGroupBox14.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.KryptonGroupBox14.TabIndex = 324
-        Me.KryptonGroupBox14.Text = "Map List"
-        Me.KryptonGroupBox14.Values.Heading = "Map List"
-        '
-        'MU_MapList_Text
-        '
-        Me.MU_MapList_Text.Location = New System.Drawing.Point(3, 3)
-        Me.MU_MapList_Text.Name = "MU_MapList_Text"
-        Me.MU_MapList_Text.Size = New System.Drawing.Size(236, 319)
-        Me.MU_MapList_Text.StateCheckedNormal.Item.Back.Color1 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedNormal.Item.Back.Color2 = System.Drawing.Color.DarkGray
-        Me.MU_MapList_Text.StateCheckedNormal.Item.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StateCheckedNormal.Item.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedNormal.Item.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.StateCheckedPressed.Item.Back.Color1 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedPressed.Item.Back.Color2 = System.Drawing.Color.DarkGray
-        Me.MU_MapList_Text.StateCheckedPressed.Item.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StateCheckedPressed.Item.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedPressed.Item.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.StateCheckedTracking.Item.Back.Color1 = System.Drawing.Color.LightGray
-        Me.MU_MapList_Text.StateCheckedTracking.Item.Back.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedTracking.Item.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StateCheckedTracking.Item.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCheckedTracking.Item.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
-        Me.MU_MapList_Text.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StateCommon.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateCommon.Border.Draw = ComponentFactory.Krypton.Toolkit.InheritBool.[False]
-        Me.MU_MapList_Text.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.StateCommon.Item.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.MU_MapList_Text.StatePressed.Item.Back.Color1 = System.Drawing.Color.LightGray
-        Me.MU_MapList_Text.StatePressed.Item.Back.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StatePressed.Item.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StatePressed.Item.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StatePressed.Item.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.StateTracking.Item.Back.Color1 = System.Drawing.Color.LightGray
-        Me.MU_MapList_Text.StateTracking.Item.Back.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateTracking.Item.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_MapList_Text.StateTracking.Item.Border.Color2 = System.Drawing.Color.Silver
-        Me.MU_MapList_Text.StateTracking.Item.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-                    Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.MU_MapList_Text.TabIndex = 295
-        '
-        'KryptonGroupBox13
-        '
-        Me.KryptonGroupBox13.CaptionStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.TitleControl
-        Me.KryptonGroupBox13.Location = New System.Drawing.Point(262, 4)
-        Me.KryptonGroupBox13.Name = "KryptonGroupBox13"
-        '
-        'KryptonGroupBox13.Panel
-        '
-        Me.KryptonGroupBox13.Panel.Controls.Add(Me.MU_MapInfo_Text)
-        Me.KryptonGroupBox13.Size = New System.Drawing.Size(502, 93)
-        Me.KryptonGroupBox13.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox13.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
-        Me.KryptonGroupBox13.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+    Private Sub InitializeComponent()
+        Me.InitializeComponentPart1()
+        Me.InitializeComponentPart2()
+        Me.InitializeComponentPart3()
+        Me.InitializeComponentPart4()
+        Me.InitializeComponentPart5()
+        Me.InitializeComponentPart6()
     End Sub
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart1()
+        Me.components = New System.ComponentModel.Container()
+        Me.KryptonPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
+        Me.BP_Info_Button = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.BP_RealTime_Button = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.BP_TuneConstant_Button = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.BP_UploadMap_Button = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.BP_Settings_Button = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.BikeInfo_Header = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.KryptonGroupBox4 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel2 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ChassisSerial_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel5 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ECUSerial_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel9 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.CurrentMap_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel13 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.EngineHours_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel20 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.TPSLow_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel21 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.TPSHigh_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel22 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.IdleCO_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonLabel23 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.BikeInfo_FuelOffset_Text = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonGroupBox5 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.Faults_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ClearFaults_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.RealTime_Header = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.KryptonGroupBox20 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.RPMText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox22 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.ThrottlePosText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox21 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.GearText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox19 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel31 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ActiveMapText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel35 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RT_FrontLambda_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel30 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RT_RearLambda_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox17 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel19 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.AirTempText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel17 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.WaterTempText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox18 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel25 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.BattVoltageText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel27 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.BaroText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox16 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel36 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.FrontFuelText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel34 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RearFuelText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox27 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel40 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.FrontSparkText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel38 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RearSparkText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox31 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel44 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.FrontPhaseText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel42 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RearPhaseText = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.TuneConstant_Header = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.KryptonGroupBox8 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.Offset_PhaseReset_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_RearPhase_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel10 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_FrontPhase_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel12 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_Phase_Up_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_Phase_Down_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox7 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.Offset_SparkReset_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_RearSpark_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel6 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_FrontSpark_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel8 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_Saprk_Up_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_Spark_Down_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox3 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.Offset_FuelReset_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_RearFuel_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel4 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_FrontFuel_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel1 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Offset_Fuel_Up_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Offset_Fuel_Down_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox2 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.WheelPulse_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel11 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.WheelPulse_Increase_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.WheelPulse_Decrease_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.WheelSize_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel14 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.WheelSize_Increase_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.WheelSize_Decrease_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox1 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.FuelOffset_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel16 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.FuelOffset_Increase_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.FuelOffset_Decrease_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.COLevel_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel3 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.COLevel_Increase_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.COLevel_Decrease_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox9 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.CurrentTPS_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonLabel7 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.TPSSet_Low_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.TPSSet_High_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.MapUploader_Header = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.KryptonGroupBox23 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.MU_ReadInfo_Text = New ComponentFactory.Krypton.Toolkit.KryptonRichTextBox()
+        Me.MU_Read_ProgressBar = New System.Windows.Forms.ProgressBar()
+        Me.MU_ReadMap_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonGroupBox14 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.MU_MapList_Text = New ComponentFactory.Krypton.Toolkit.KryptonListBox()
+        Me.KryptonGroupBox13 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.MU_MapInfo_Text = New ComponentFactory.Krypton.Toolkit.KryptonRichTextBox()
+        Me.KryptonGroupBox12 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.MU_UploadInfo_Text = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.MU_Upload_ProgressBar = New System.Windows.Forms.ProgressBar()
+        Me.MU_VerifyMap_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.MU_UploadMap_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.Settings_Header = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.KryptonGroupBox6 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.ST_CheckForUpdate_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.ST_ProduceDeBugFile_CheckBox = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.ST_CableSerial_Text = New ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox()
+        Me.KryptonLabel24 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ST_AutoUpdate_Checkbox = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.ST_SoftwareVer_Text = New ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox()
+        Me.KryptonLabel18 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox10 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonRadioButton1 = New ComponentFactory.Krypton.Toolkit.KryptonRadioButton()
+        Me.KryptonRadioButton2 = New ComponentFactory.Krypton.Toolkit.KryptonRadioButton()
+        Me.ST_RelatimeLogToFile_CheckBox = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.ST_RealtimeRefreshRate_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox()
+        Me.KryptonLabel28 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox11 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonCheckBox2 = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.KryptonCheckBox1 = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.ST_UploadMU_ReadDelay_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox()
+        Me.KryptonLabel15 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonGroupBox15 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.KryptonLabel32 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.StartAddress_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.StartAddressError_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.ReadAddress_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonLabel29 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.BytesToRead_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.ByteReadError_Label = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.PollAddress_Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonLabel26 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.Reply_Small_TextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonTextBox1 = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
+        Me.KryptonButton3 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonLabel37 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.UploadInfo_Text = New ComponentFactory.Krypton.Toolkit.KryptonRichTextBox()
+        Me.KryptonLabel33 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.KryptonManager = New ComponentFactory.Krypton.Toolkit.KryptonManager(Me.components)
+        Me.ButtonSpecAny1 = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
+        Me.MainPage_Group = New ComponentFactory.Krypton.Toolkit.KryptonCheckSet(Me.components)
+        Me.Com_Timer = New System.Windows.Forms.Timer(Me.components)
+        CType(Me.KryptonPanel, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonPanel.SuspendLayout()
+        CType(Me.RealTime_Header, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RealTime_Header.Panel.SuspendLayout()
+        Me.RealTime_Header.SuspendLayout()
+        CType(Me.KryptonGroupBox22, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox22.Panel.SuspendLayout()
+        Me.KryptonGroupBox22.SuspendLayout()
+        CType(Me.KryptonGroupBox21, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox21.Panel.SuspendLayout()
+        Me.KryptonGroupBox21.SuspendLayout()
+        CType(Me.KryptonGroupBox20, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox20.Panel.SuspendLayout()
+        Me.KryptonGroupBox20.SuspendLayout()
+        CType(Me.KryptonGroupBox19, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox19.Panel.SuspendLayout()
+        Me.KryptonGroupBox19.SuspendLayout()
+        CType(Me.KryptonGroupBox18, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox18.Panel.SuspendLayout()
+        Me.KryptonGroupBox18.SuspendLayout()
+        CType(Me.KryptonGroupBox17, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox17.Panel.SuspendLayout()
+        Me.KryptonGroupBox17.SuspendLayout()
+        CType(Me.KryptonGroupBox31, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox31.Panel.SuspendLayout()
+        Me.KryptonGroupBox31.SuspendLayout()
+        CType(Me.KryptonGroupBox27, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox27.Panel.SuspendLayout()
+        Me.KryptonGroupBox27.SuspendLayout()
+        CType(Me.KryptonGroupBox16, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox16.Panel.SuspendLayout()
+        Me.KryptonGroupBox16.SuspendLayout()
+        CType(Me.BikeInfo_Header, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BikeInfo_Header.Panel.SuspendLayout()
+        Me.BikeInfo_Header.SuspendLayout()
+        CType(Me.KryptonGroupBox5, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox5.Panel.SuspendLayout()
+        Me.KryptonGroupBox5.SuspendLayout()
+        CType(Me.KryptonGroupBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox4.Panel.SuspendLayout()
+        Me.KryptonGroupBox4.SuspendLayout()
+        CType(Me.Settings_Header, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Settings_Header.Panel.SuspendLayout()
+        Me.Settings_Header.SuspendLayout()
+        CType(Me.KryptonGroupBox15, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox15.Panel.SuspendLayout()
+        Me.KryptonGroupBox15.SuspendLayout()
+        CType(Me.KryptonGroupBox11, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox11.Panel.SuspendLayout()
+        Me.KryptonGroupBox11.SuspendLayout()
+        CType(Me.KryptonGroupBox10, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox10.Panel.SuspendLayout()
+        Me.KryptonGroupBox10.SuspendLayout()
+        CType(Me.KryptonGroupBox6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox6.Panel.SuspendLayout()
+        Me.KryptonGroupBox6.SuspendLayout()
+        CType(Me.MapUploader_Header, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MapUploader_Header.Panel.SuspendLayout()
+        Me.MapUploader_Header.SuspendLayout()
+        CType(Me.KryptonGroupBox23, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox23.Panel.SuspendLayout()
+        Me.KryptonGroupBox23.SuspendLayout()
+        CType(Me.KryptonGroupBox14, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox14.Panel.SuspendLayout()
+        Me.KryptonGroupBox14.SuspendLayout()
+        CType(Me.KryptonGroupBox13, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox13.Panel.SuspendLayout()
+        Me.KryptonGroupBox13.SuspendLayout()
+        CType(Me.KryptonGroupBox12, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox12.Panel.SuspendLayout()
+        Me.KryptonGroupBox12.SuspendLayout()
+        CType(Me.TuneConstant_Header, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TuneConstant_Header.Panel.SuspendLayout()
+        Me.TuneConstant_Header.SuspendLayout()
+        CType(Me.KryptonGroupBox8, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox8.Panel.SuspendLayout()
+        Me.KryptonGroupBox8.SuspendLayout()
+        CType(Me.KryptonGroupBox7, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox7.Panel.SuspendLayout()
+        Me.KryptonGroupBox7.SuspendLayout()
+        CType(Me.KryptonGroupBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox3.Panel.SuspendLayout()
+        Me.KryptonGroupBox3.SuspendLayout()
+        CType(Me.KryptonGroupBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox2.Panel.SuspendLayout()
+        Me.KryptonGroupBox2.SuspendLayout()
+        CType(Me.KryptonGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox1.Panel.SuspendLayout()
+        Me.KryptonGroupBox1.SuspendLayout()
+        CType(Me.KryptonGroupBox9, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.KryptonGroupBox9.Panel.SuspendLayout()
+        Me.KryptonGroupBox9.SuspendLayout()
+        CType(Me.MainPage_Group, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+    End Sub
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart2()
+        '
+        'KryptonPanel
+        '
+        Me.KryptonPanel.Controls.Add(Me.BP_Info_Button)
+        Me.KryptonPanel.Controls.Add(Me.BP_RealTime_Button)
+        Me.KryptonPanel.Controls.Add(Me.BP_TuneConstant_Button)
+        Me.KryptonPanel.Controls.Add(Me.BP_UploadMap_Button)
+        Me.KryptonPanel.Controls.Add(Me.BP_Settings_Button)
+        Me.KryptonPanel.Controls.Add(Me.BikeInfo_Header)
+        Me.KryptonPanel.Controls.Add(Me.RealTime_Header)
+        Me.KryptonPanel.Controls.Add(Me.TuneConstant_Header)
+        Me.KryptonPanel.Controls.Add(Me.MapUploader_Header)
+        Me.KryptonPanel.Controls.Add(Me.Settings_Header)
+        Me.KryptonPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.KryptonPanel.Location = New System.Drawing.Point(0, 0)
+        Me.KryptonPanel.Name = "KryptonPanel"
+        Me.KryptonPanel.Size = New System.Drawing.Size(1601, 1274)
+        Me.KryptonPanel.TabIndex = 0
+        '
+        'BikeInfo_Header
+        '
+        Me.BikeInfo_Header.HeaderVisibleSecondary = False
+        Me.BikeInfo_Header.Location = New System.Drawing.Point(10, 46)
+        Me.BikeInfo_Header.Name = "BikeInfo_Header"
+        '
+        'BikeInfo_Header.Panel
+        '
+        Me.BikeInfo_Header.Panel.Controls.Add(Me.KryptonGroupBox4)
+        Me.BikeInfo_Header.Panel.Controls.Add(Me.KryptonGroupBox5)
+        Me.BikeInfo_Header.Size = New System.Drawing.Size(774, 389)
+        Me.BikeInfo_Header.TabIndex = 266
+        Me.BikeInfo_Header.ValuesPrimary.Heading = "Bike Info"
+        '
+        'KryptonGroupBox4
+        '
+        Me.KryptonGroupBox4.Location = New System.Drawing.Point(9, 4)
+        Me.KryptonGroupBox4.Name = "KryptonGroupBox4"
+        '
+        'KryptonGroupBox4.Panel
+        '
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel2)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.ChassisSerial_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel5)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.ECUSerial_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel9)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.CurrentMap_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel13)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.EngineHours_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel20)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.TPSLow_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel21)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.TPSHigh_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel22)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.IdleCO_Text)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.KryptonLabel23)
+        Me.KryptonGroupBox4.Panel.Controls.Add(Me.BikeInfo_FuelOffset_Text)
+        Me.KryptonGroupBox4.Size = New System.Drawing.Size(380, 351)
+        Me.KryptonGroupBox4.TabIndex = 0
+        Me.KryptonGroupBox4.Values.Heading = "ECU Information"
+        '
+        'KryptonLabel2
+        '
+        Me.KryptonLabel2.AutoSize = False
+        Me.KryptonLabel2.Location = New System.Drawing.Point(4, 6)
+        Me.KryptonLabel2.Name = "KryptonLabel2"
+        Me.KryptonLabel2.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel2.TabIndex = 0
+        Me.KryptonLabel2.Values.Text = "Chassis Serial"
+        '
+        'ChassisSerial_Text
+        '
+        Me.ChassisSerial_Text.Location = New System.Drawing.Point(160, 6)
+        Me.ChassisSerial_Text.Name = "ChassisSerial_Text"
+        Me.ChassisSerial_Text.ReadOnly = True
+        Me.ChassisSerial_Text.Size = New System.Drawing.Size(210, 26)
+        Me.ChassisSerial_Text.TabIndex = 1
+        '
+        'KryptonLabel5
+        '
+        Me.KryptonLabel5.AutoSize = False
+        Me.KryptonLabel5.Location = New System.Drawing.Point(4, 46)
+        Me.KryptonLabel5.Name = "KryptonLabel5"
+        Me.KryptonLabel5.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel5.TabIndex = 2
+        Me.KryptonLabel5.Values.Text = "ECU Serial"
+        '
+        'ECUSerial_Text
+        '
+        Me.ECUSerial_Text.Location = New System.Drawing.Point(160, 46)
+        Me.ECUSerial_Text.Name = "ECUSerial_Text"
+        Me.ECUSerial_Text.ReadOnly = True
+        Me.ECUSerial_Text.Size = New System.Drawing.Size(210, 26)
+        Me.ECUSerial_Text.TabIndex = 3
+        '
+        'KryptonLabel9
+        '
+        Me.KryptonLabel9.AutoSize = False
+        Me.KryptonLabel9.Location = New System.Drawing.Point(4, 86)
+        Me.KryptonLabel9.Name = "KryptonLabel9"
+        Me.KryptonLabel9.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel9.TabIndex = 4
+        Me.KryptonLabel9.Values.Text = "Current Map"
+        '
+        'CurrentMap_Text
+        '
+        Me.CurrentMap_Text.Location = New System.Drawing.Point(160, 86)
+        Me.CurrentMap_Text.Name = "CurrentMap_Text"
+        Me.CurrentMap_Text.ReadOnly = True
+        Me.CurrentMap_Text.Size = New System.Drawing.Size(210, 26)
+        Me.CurrentMap_Text.TabIndex = 5
+        '
+        'KryptonLabel13
+        '
+        Me.KryptonLabel13.AutoSize = False
+        Me.KryptonLabel13.Location = New System.Drawing.Point(4, 126)
+        Me.KryptonLabel13.Name = "KryptonLabel13"
+        Me.KryptonLabel13.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel13.TabIndex = 6
+        Me.KryptonLabel13.Values.Text = "Engine Hours"
+        '
+        'EngineHours_Text
+        '
+        Me.EngineHours_Text.Location = New System.Drawing.Point(160, 126)
+        Me.EngineHours_Text.Name = "EngineHours_Text"
+        Me.EngineHours_Text.ReadOnly = True
+        Me.EngineHours_Text.Size = New System.Drawing.Size(210, 26)
+        Me.EngineHours_Text.TabIndex = 7
+        '
+        'KryptonLabel20
+        '
+        Me.KryptonLabel20.AutoSize = False
+        Me.KryptonLabel20.Location = New System.Drawing.Point(4, 166)
+        Me.KryptonLabel20.Name = "KryptonLabel20"
+        Me.KryptonLabel20.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel20.TabIndex = 8
+        Me.KryptonLabel20.Values.Text = "TPS Low"
+        '
+        'TPSLow_Text
+        '
+        Me.TPSLow_Text.Location = New System.Drawing.Point(160, 166)
+        Me.TPSLow_Text.Name = "TPSLow_Text"
+        Me.TPSLow_Text.ReadOnly = True
+        Me.TPSLow_Text.Size = New System.Drawing.Size(210, 26)
+        Me.TPSLow_Text.TabIndex = 9
+        '
+        'KryptonLabel21
+        '
+        Me.KryptonLabel21.AutoSize = False
+        Me.KryptonLabel21.Location = New System.Drawing.Point(4, 206)
+        Me.KryptonLabel21.Name = "KryptonLabel21"
+        Me.KryptonLabel21.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel21.TabIndex = 10
+        Me.KryptonLabel21.Values.Text = "TPS High"
+        '
+        'TPSHigh_Text
+        '
+        Me.TPSHigh_Text.Location = New System.Drawing.Point(160, 206)
+        Me.TPSHigh_Text.Name = "TPSHigh_Text"
+        Me.TPSHigh_Text.ReadOnly = True
+        Me.TPSHigh_Text.Size = New System.Drawing.Size(210, 26)
+        Me.TPSHigh_Text.TabIndex = 11
+        '
+        'KryptonLabel22
+        '
+        Me.KryptonLabel22.AutoSize = False
+        Me.KryptonLabel22.Location = New System.Drawing.Point(4, 246)
+        Me.KryptonLabel22.Name = "KryptonLabel22"
+        Me.KryptonLabel22.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel22.TabIndex = 12
+        Me.KryptonLabel22.Values.Text = "Idle CO"
+        '
+        'IdleCO_Text
+        '
+        Me.IdleCO_Text.Location = New System.Drawing.Point(160, 246)
+        Me.IdleCO_Text.Name = "IdleCO_Text"
+        Me.IdleCO_Text.ReadOnly = True
+        Me.IdleCO_Text.Size = New System.Drawing.Size(210, 26)
+        Me.IdleCO_Text.TabIndex = 13
+        '
+        'KryptonLabel23
+        '
+        Me.KryptonLabel23.AutoSize = False
+        Me.KryptonLabel23.Location = New System.Drawing.Point(4, 286)
+        Me.KryptonLabel23.Name = "KryptonLabel23"
+        Me.KryptonLabel23.Size = New System.Drawing.Size(150, 26)
+        Me.KryptonLabel23.TabIndex = 14
+        Me.KryptonLabel23.Values.Text = "Fuel Offset"
+        '
+        'BikeInfo_FuelOffset_Text
+        '
+        Me.BikeInfo_FuelOffset_Text.Location = New System.Drawing.Point(160, 286)
+        Me.BikeInfo_FuelOffset_Text.Name = "BikeInfo_FuelOffset_Text"
+        Me.BikeInfo_FuelOffset_Text.ReadOnly = True
+        Me.BikeInfo_FuelOffset_Text.Size = New System.Drawing.Size(210, 26)
+        Me.BikeInfo_FuelOffset_Text.TabIndex = 15
+        '
+        'KryptonGroupBox5
+        '
+        Me.KryptonGroupBox5.Location = New System.Drawing.Point(395, 4)
+        Me.KryptonGroupBox5.Name = "KryptonGroupBox5"
+        '
+        'KryptonGroupBox5.Panel
+        '
+        Me.KryptonGroupBox5.Panel.Controls.Add(Me.Faults_Text)
+        Me.KryptonGroupBox5.Panel.Controls.Add(Me.ClearFaults_Button)
+        Me.KryptonGroupBox5.Size = New System.Drawing.Size(369, 351)
+        Me.KryptonGroupBox5.TabIndex = 1
+        Me.KryptonGroupBox5.Values.Heading = "Fault Codes"
+        '
+        'Faults_Text
+        '
+        Me.Faults_Text.AutoSize = False
+        Me.Faults_Text.Location = New System.Drawing.Point(5, 5)
+        Me.Faults_Text.Name = "Faults_Text"
+        Me.Faults_Text.Size = New System.Drawing.Size(355, 270)
+        Me.Faults_Text.TabIndex = 0
+        '
+        'ClearFaults_Button
+        '
+        Me.ClearFaults_Button.Location = New System.Drawing.Point(5, 281)
+        Me.ClearFaults_Button.Name = "ClearFaults_Button"
+        Me.ClearFaults_Button.Size = New System.Drawing.Size(355, 36)
+        Me.ClearFaults_Button.TabIndex = 1
+        Me.ClearFaults_Button.Values.Text = "Clear Faults"
+        '
+        'RealTime_Header
+        '
+        Me.RealTime_Header.HeaderVisibleSecondary = False
+        Me.RealTime_Header.Location = New System.Drawing.Point(816, 46)
+        Me.RealTime_Header.Name = "RealTime_Header"
+        '
+        'RealTime_Header.Panel
+        '
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox20)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox22)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox21)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox19)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox17)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox18)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox16)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox27)
+        Me.RealTime_Header.Panel.Controls.Add(Me.KryptonGroupBox31)
+        Me.RealTime_Header.Size = New System.Drawing.Size(774, 389)
+        Me.RealTime_Header.TabIndex = 267
+        Me.RealTime_Header.ValuesPrimary.Heading = "Realtime Data"
+        '
+        'KryptonGroupBox20
+        '
+        Me.KryptonGroupBox20.Location = New System.Drawing.Point(9, 4)
+        Me.KryptonGroupBox20.Name = "KryptonGroupBox20"
+        '
+        'KryptonGroupBox20.Panel
+        '
+        Me.KryptonGroupBox20.Panel.Controls.Add(Me.RPMText)
+        Me.KryptonGroupBox20.Size = New System.Drawing.Size(247, 86)
+        Me.KryptonGroupBox20.TabIndex = 0
+        Me.KryptonGroupBox20.Values.Heading = "RPM"
+        '
+        'RPMText
+        '
+        Me.RPMText.AutoSize = False
+        Me.RPMText.Location = New System.Drawing.Point(5, 5)
+        Me.RPMText.Name = "RPMText"
+        Me.RPMText.Size = New System.Drawing.Size(234, 43)
+        Me.RPMText.TabIndex = 0
+        '
+        'KryptonGroupBox22
+        '
+        Me.KryptonGroupBox22.Location = New System.Drawing.Point(262, 4)
+        Me.KryptonGroupBox22.Name = "KryptonGroupBox22"
+        '
+        'KryptonGroupBox22.Panel
+        '
+        Me.KryptonGroupBox22.Panel.Controls.Add(Me.ThrottlePosText)
+        Me.KryptonGroupBox22.Size = New System.Drawing.Size(247, 86)
+        Me.KryptonGroupBox22.TabIndex = 1
+        Me.KryptonGroupBox22.Values.Heading = "Throttle Position"
+        '
+        'ThrottlePosText
+        '
+        Me.ThrottlePosText.AutoSize = False
+        Me.ThrottlePosText.Location = New System.Drawing.Point(5, 5)
+        Me.ThrottlePosText.Name = "ThrottlePosText"
+        Me.ThrottlePosText.Size = New System.Drawing.Size(234, 43)
+        Me.ThrottlePosText.TabIndex = 0
+        '
+        'KryptonGroupBox21
+        '
+        Me.KryptonGroupBox21.Location = New System.Drawing.Point(517, 4)
+        Me.KryptonGroupBox21.Name = "KryptonGroupBox21"
+        '
+        'KryptonGroupBox21.Panel
+        '
+        Me.KryptonGroupBox21.Panel.Controls.Add(Me.GearText)
+        Me.KryptonGroupBox21.Size = New System.Drawing.Size(247, 86)
+        Me.KryptonGroupBox21.TabIndex = 2
+        Me.KryptonGroupBox21.Values.Heading = "Gear"
+        '
+        'GearText
+        '
+        Me.GearText.AutoSize = False
+        Me.GearText.Location = New System.Drawing.Point(5, 5)
+        Me.GearText.Name = "GearText"
+        Me.GearText.Size = New System.Drawing.Size(234, 43)
+        Me.GearText.TabIndex = 0
+        '
+        'KryptonGroupBox19
+        '
+        Me.KryptonGroupBox19.Location = New System.Drawing.Point(9, 96)
+        Me.KryptonGroupBox19.Name = "KryptonGroupBox19"
+        '
+        'KryptonGroupBox19.Panel
+        '
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.KryptonLabel31)
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.ActiveMapText)
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.KryptonLabel35)
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.RT_FrontLambda_Text)
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.KryptonLabel30)
+        Me.KryptonGroupBox19.Panel.Controls.Add(Me.RT_RearLambda_Text)
+        Me.KryptonGroupBox19.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox19.TabIndex = 3
+        Me.KryptonGroupBox19.Values.Heading = "Active Map / Lambda"
+        '
+        'KryptonLabel31
+        '
+        Me.KryptonLabel31.AutoSize = False
+        Me.KryptonLabel31.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel31.Name = "KryptonLabel31"
+        Me.KryptonLabel31.Size = New System.Drawing.Size(75, 24)
+        Me.KryptonLabel31.TabIndex = 0
+        Me.KryptonLabel31.Values.Text = "Active Map"
+        '
+        'ActiveMapText
+        '
+        Me.ActiveMapText.AutoSize = False
+        Me.ActiveMapText.Location = New System.Drawing.Point(5, 27)
+        Me.ActiveMapText.Name = "ActiveMapText"
+        Me.ActiveMapText.Size = New System.Drawing.Size(75, 43)
+        Me.ActiveMapText.TabIndex = 1
+        '
+        'KryptonLabel35
+        '
+        Me.KryptonLabel35.AutoSize = False
+        Me.KryptonLabel35.Location = New System.Drawing.Point(84, 3)
+        Me.KryptonLabel35.Name = "KryptonLabel35"
+        Me.KryptonLabel35.Size = New System.Drawing.Size(75, 24)
+        Me.KryptonLabel35.TabIndex = 2
+        Me.KryptonLabel35.Values.Text = "Front Lambda"
+        '
+        'RT_FrontLambda_Text
+        '
+        Me.RT_FrontLambda_Text.AutoSize = False
+        Me.RT_FrontLambda_Text.Location = New System.Drawing.Point(84, 27)
+        Me.RT_FrontLambda_Text.Name = "RT_FrontLambda_Text"
+        Me.RT_FrontLambda_Text.Size = New System.Drawing.Size(75, 43)
+        Me.RT_FrontLambda_Text.TabIndex = 3
+        '
+        'KryptonLabel30
+        '
+        Me.KryptonLabel30.AutoSize = False
+        Me.KryptonLabel30.Location = New System.Drawing.Point(163, 3)
+        Me.KryptonLabel30.Name = "KryptonLabel30"
+        Me.KryptonLabel30.Size = New System.Drawing.Size(75, 24)
+        Me.KryptonLabel30.TabIndex = 4
+        Me.KryptonLabel30.Values.Text = "Rear Lambda"
+        '
+        'RT_RearLambda_Text
+        '
+        Me.RT_RearLambda_Text.AutoSize = False
+        Me.RT_RearLambda_Text.Location = New System.Drawing.Point(163, 27)
+        Me.RT_RearLambda_Text.Name = "RT_RearLambda_Text"
+        Me.RT_RearLambda_Text.Size = New System.Drawing.Size(75, 43)
+        Me.RT_RearLambda_Text.TabIndex = 5
+        '
+        'KryptonGroupBox17
+        '
+        Me.KryptonGroupBox17.Location = New System.Drawing.Point(262, 96)
+        Me.KryptonGroupBox17.Name = "KryptonGroupBox17"
+        '
+        'KryptonGroupBox17.Panel
+        '
+        Me.KryptonGroupBox17.Panel.Controls.Add(Me.KryptonLabel19)
+        Me.KryptonGroupBox17.Panel.Controls.Add(Me.AirTempText)
+        Me.KryptonGroupBox17.Panel.Controls.Add(Me.KryptonLabel17)
+        Me.KryptonGroupBox17.Panel.Controls.Add(Me.WaterTempText)
+        Me.KryptonGroupBox17.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox17.TabIndex = 4
+        Me.KryptonGroupBox17.Values.Heading = "Temperature"
+        '
+        'KryptonLabel19
+        '
+        Me.KryptonLabel19.AutoSize = False
+        Me.KryptonLabel19.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel19.Name = "KryptonLabel19"
+        Me.KryptonLabel19.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel19.TabIndex = 0
+        Me.KryptonLabel19.Values.Text = "Air"
+        '
+        'AirTempText
+        '
+        Me.AirTempText.AutoSize = False
+        Me.AirTempText.Location = New System.Drawing.Point(5, 27)
+        Me.AirTempText.Name = "AirTempText"
+        Me.AirTempText.Size = New System.Drawing.Size(115, 43)
+        Me.AirTempText.TabIndex = 1
+        '
+        'KryptonLabel17
+        '
+        Me.KryptonLabel17.AutoSize = False
+        Me.KryptonLabel17.Location = New System.Drawing.Point(124, 3)
+        Me.KryptonLabel17.Name = "KryptonLabel17"
+        Me.KryptonLabel17.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel17.TabIndex = 2
+        Me.KryptonLabel17.Values.Text = "Coolant"
+        '
+        'WaterTempText
+        '
+        Me.WaterTempText.AutoSize = False
+        Me.WaterTempText.Location = New System.Drawing.Point(124, 27)
+        Me.WaterTempText.Name = "WaterTempText"
+        Me.WaterTempText.Size = New System.Drawing.Size(115, 43)
+        Me.WaterTempText.TabIndex = 3
+        '
+        'KryptonGroupBox18
+        '
+        Me.KryptonGroupBox18.Location = New System.Drawing.Point(517, 96)
+        Me.KryptonGroupBox18.Name = "KryptonGroupBox18"
+        '
+        'KryptonGroupBox18.Panel
+        '
+        Me.KryptonGroupBox18.Panel.Controls.Add(Me.KryptonLabel25)
+        Me.KryptonGroupBox18.Panel.Controls.Add(Me.BattVoltageText)
+        Me.KryptonGroupBox18.Panel.Controls.Add(Me.KryptonLabel27)
+        Me.KryptonGroupBox18.Panel.Controls.Add(Me.BaroText)
+        Me.KryptonGroupBox18.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox18.TabIndex = 5
+        Me.KryptonGroupBox18.Values.Heading = "Battery / Baro"
+        '
+        'KryptonLabel25
+        '
+        Me.KryptonLabel25.AutoSize = False
+        Me.KryptonLabel25.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel25.Name = "KryptonLabel25"
+        Me.KryptonLabel25.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel25.TabIndex = 0
+        Me.KryptonLabel25.Values.Text = "Battery"
+        '
+        'BattVoltageText
+        '
+        Me.BattVoltageText.AutoSize = False
+        Me.BattVoltageText.Location = New System.Drawing.Point(5, 27)
+        Me.BattVoltageText.Name = "BattVoltageText"
+        Me.BattVoltageText.Size = New System.Drawing.Size(115, 43)
+        Me.BattVoltageText.TabIndex = 1
+        '
+        'KryptonLabel27
+        '
+        Me.KryptonLabel27.AutoSize = False
+        Me.KryptonLabel27.Location = New System.Drawing.Point(124, 3)
+        Me.KryptonLabel27.Name = "KryptonLabel27"
+        Me.KryptonLabel27.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel27.TabIndex = 2
+        Me.KryptonLabel27.Values.Text = "Baro Pressure"
+        '
+        'BaroText
+        '
+        Me.BaroText.AutoSize = False
+        Me.BaroText.Location = New System.Drawing.Point(124, 27)
+        Me.BaroText.Name = "BaroText"
+        Me.BaroText.Size = New System.Drawing.Size(115, 43)
+        Me.BaroText.TabIndex = 3
+        '
+        'KryptonGroupBox16
+        '
+        Me.KryptonGroupBox16.Location = New System.Drawing.Point(9, 228)
+        Me.KryptonGroupBox16.Name = "KryptonGroupBox16"
+        '
+        'KryptonGroupBox16.Panel
+        '
+        Me.KryptonGroupBox16.Panel.Controls.Add(Me.KryptonLabel36)
+        Me.KryptonGroupBox16.Panel.Controls.Add(Me.FrontFuelText)
+        Me.KryptonGroupBox16.Panel.Controls.Add(Me.KryptonLabel34)
+        Me.KryptonGroupBox16.Panel.Controls.Add(Me.RearFuelText)
+        Me.KryptonGroupBox16.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox16.TabIndex = 6
+        Me.KryptonGroupBox16.Values.Heading = "Injection Quantity"
+        '
+        'KryptonLabel36
+        '
+        Me.KryptonLabel36.AutoSize = False
+        Me.KryptonLabel36.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel36.Name = "KryptonLabel36"
+        Me.KryptonLabel36.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel36.TabIndex = 0
+        Me.KryptonLabel36.Values.Text = "Front"
+        '
+        'FrontFuelText
+        '
+        Me.FrontFuelText.AutoSize = False
+        Me.FrontFuelText.Location = New System.Drawing.Point(5, 27)
+        Me.FrontFuelText.Name = "FrontFuelText"
+        Me.FrontFuelText.Size = New System.Drawing.Size(115, 43)
+        Me.FrontFuelText.TabIndex = 1
+        '
+        'KryptonLabel34
+        '
+        Me.KryptonLabel34.AutoSize = False
+        Me.KryptonLabel34.Location = New System.Drawing.Point(124, 3)
+        Me.KryptonLabel34.Name = "KryptonLabel34"
+        Me.KryptonLabel34.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel34.TabIndex = 2
+        Me.KryptonLabel34.Values.Text = "Rear"
+        '
+        'RearFuelText
+        '
+        Me.RearFuelText.AutoSize = False
+        Me.RearFuelText.Location = New System.Drawing.Point(124, 27)
+        Me.RearFuelText.Name = "RearFuelText"
+        Me.RearFuelText.Size = New System.Drawing.Size(115, 43)
+        Me.RearFuelText.TabIndex = 3
+        '
+        'KryptonGroupBox27
+        '
+        Me.KryptonGroupBox27.Location = New System.Drawing.Point(262, 228)
+        Me.KryptonGroupBox27.Name = "KryptonGroupBox27"
+        '
+        'KryptonGroupBox27.Panel
+        '
+        Me.KryptonGroupBox27.Panel.Controls.Add(Me.KryptonLabel40)
+        Me.KryptonGroupBox27.Panel.Controls.Add(Me.FrontSparkText)
+        Me.KryptonGroupBox27.Panel.Controls.Add(Me.KryptonLabel38)
+        Me.KryptonGroupBox27.Panel.Controls.Add(Me.RearSparkText)
+        Me.KryptonGroupBox27.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox27.TabIndex = 7
+        Me.KryptonGroupBox27.Values.Heading = "Ignition Timing"
+        '
+        'KryptonLabel40
+        '
+        Me.KryptonLabel40.AutoSize = False
+        Me.KryptonLabel40.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel40.Name = "KryptonLabel40"
+        Me.KryptonLabel40.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel40.TabIndex = 0
+        Me.KryptonLabel40.Values.Text = "Front"
+        '
+        'FrontSparkText
+        '
+        Me.FrontSparkText.AutoSize = False
+        Me.FrontSparkText.Location = New System.Drawing.Point(5, 27)
+        Me.FrontSparkText.Name = "FrontSparkText"
+        Me.FrontSparkText.Size = New System.Drawing.Size(115, 43)
+        Me.FrontSparkText.TabIndex = 1
+        '
+        'KryptonLabel38
+        '
+        Me.KryptonLabel38.AutoSize = False
+        Me.KryptonLabel38.Location = New System.Drawing.Point(124, 3)
+        Me.KryptonLabel38.Name = "KryptonLabel38"
+        Me.KryptonLabel38.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel38.TabIndex = 2
+        Me.KryptonLabel38.Values.Text = "Rear"
+        '
+        'RearSparkText
+        '
+        Me.RearSparkText.AutoSize = False
+        Me.RearSparkText.Location = New System.Drawing.Point(124, 27)
+        Me.RearSparkText.Name = "RearSparkText"
+        Me.RearSparkText.Size = New System.Drawing.Size(115, 43)
+        Me.RearSparkText.TabIndex = 3
+        '
+        'KryptonGroupBox31
+        '
+        Me.KryptonGroupBox31.Location = New System.Drawing.Point(517, 228)
+        Me.KryptonGroupBox31.Name = "KryptonGroupBox31"
+        '
+        'KryptonGroupBox31.Panel
+        '
+        Me.KryptonGroupBox31.Panel.Controls.Add(Me.KryptonLabel44)
+        Me.KryptonGroupBox31.Panel.Controls.Add(Me.FrontPhaseText)
+        Me.KryptonGroupBox31.Panel.Controls.Add(Me.KryptonLabel42)
+        Me.KryptonGroupBox31.Panel.Controls.Add(Me.RearPhaseText)
+        Me.KryptonGroupBox31.Size = New System.Drawing.Size(247, 126)
+        Me.KryptonGroupBox31.TabIndex = 8
+        Me.KryptonGroupBox31.Values.Heading = "Injection Phase"
+        '
+        'KryptonLabel44
+        '
+        Me.KryptonLabel44.AutoSize = False
+        Me.KryptonLabel44.Location = New System.Drawing.Point(5, 3)
+        Me.KryptonLabel44.Name = "KryptonLabel44"
+        Me.KryptonLabel44.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel44.TabIndex = 0
+        Me.KryptonLabel44.Values.Text = "Front"
+        '
+        'FrontPhaseText
+        '
+        Me.FrontPhaseText.AutoSize = False
+        Me.FrontPhaseText.Location = New System.Drawing.Point(5, 27)
+        Me.FrontPhaseText.Name = "FrontPhaseText"
+        Me.FrontPhaseText.Size = New System.Drawing.Size(115, 43)
+        Me.FrontPhaseText.TabIndex = 1
+        '
+        'KryptonLabel42
+        '
+        Me.KryptonLabel42.AutoSize = False
+        Me.KryptonLabel42.Location = New System.Drawing.Point(124, 3)
+        Me.KryptonLabel42.Name = "KryptonLabel42"
+        Me.KryptonLabel42.Size = New System.Drawing.Size(115, 24)
+        Me.KryptonLabel42.TabIndex = 2
+        Me.KryptonLabel42.Values.Text = "Rear"
+        '
+        'RearPhaseText
+        '
+        Me.RearPhaseText.AutoSize = False
+        Me.RearPhaseText.Location = New System.Drawing.Point(124, 27)
+        Me.RearPhaseText.Name = "RearPhaseText"
+        Me.RearPhaseText.Size = New System.Drawing.Size(115, 43)
+        Me.RearPhaseText.TabIndex = 3
+        '
+        'Settings_Header
+        '
+        Me.Settings_Header.HeaderVisibleSecondary = False
+        Me.Settings_Header.Location = New System.Drawing.Point(10, 444)
+        Me.Settings_Header.Name = "Settings_Header"
+        '
+        'Settings_Header.Panel
+        '
+        Me.Settings_Header.Panel.Controls.Add(Me.KryptonGroupBox6)
+        Me.Settings_Header.Panel.Controls.Add(Me.KryptonGroupBox10)
+        Me.Settings_Header.Panel.Controls.Add(Me.KryptonGroupBox11)
+        Me.Settings_Header.Panel.Controls.Add(Me.KryptonGroupBox15)
+        Me.Settings_Header.Size = New System.Drawing.Size(774, 389)
+        Me.Settings_Header.TabIndex = 270
+        Me.Settings_Header.ValuesPrimary.Heading = "Settings"
+        '
+        'KryptonGroupBox15
+        '
+        Me.KryptonGroupBox15.Location = New System.Drawing.Point(9, 185)
+        Me.KryptonGroupBox15.Name = "KryptonGroupBox15"
+        '
+        'KryptonGroupBox15.Panel
+        '
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.KryptonLabel32)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.StartAddress_TextBox)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.StartAddressError_Label)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.ReadAddress_Button)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.KryptonLabel29)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.BytesToRead_TextBox)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.ByteReadError_Label)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.PollAddress_Button)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.KryptonLabel26)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.Reply_Small_TextBox)
+        Me.KryptonGroupBox15.Panel.Controls.Add(Me.KryptonTextBox1)
+        Me.KryptonGroupBox15.Size = New System.Drawing.Size(755, 170)
+        Me.KryptonGroupBox15.TabIndex = 325
+        Me.KryptonGroupBox15.Values.Heading = "Read ECU Address"
+    End Sub
+
 End Class
