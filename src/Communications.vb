@@ -722,7 +722,7 @@ Module Communications
                     If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Substract Then
+                    ElseIf Direction = Constants.Subtract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -758,7 +758,7 @@ Module Communications
                     If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Substract Then
+                    ElseIf Direction = Constants.Subtract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -790,7 +790,7 @@ Module Communications
                     If Direction = Constants.Add Then
                         TempOffsetLeft += 1
                         TempOffsetRight += 1
-                    ElseIf Direction = Constants.Substract Then
+                    ElseIf Direction = Constants.Subtract Then
                         TempOffsetLeft -= 1
                         TempOffsetRight -= 1
                     End If
@@ -1048,7 +1048,7 @@ Module Communications
                     Realtime.RearInjectionPhaseCorrection = Convert.ToByte(data.Substring(84 + LocalCounter, 2), 16)
                     Realtime.CurrentMap = Convert.ToByte(data.Substring(86 + LocalCounter, 2), 16)
                 End If
-                'Handel Logging
+                'Handle Logging
                 If RealtimeLogToFile Then
                     ' Logging runs before the map and gear codes are turned into text. Each row
                     ' therefore holds the raw gear number and, for WRD, the raw map number. Each
@@ -1153,7 +1153,7 @@ Module Communications
             If BytesToRead.Length >= 1 Then
                 Output = New System.Text.StringBuilder
                 Output.Append(CommandReadHeader)
-                Output.Append(CalulateAddress(Address, BytesToRead))
+                Output.Append(CalculateAddress(Address, BytesToRead))
                 Output.Append(CheckSumValue(Output.ToString))
 
                 Dim Reply As String = InterfaceCable.CommandASCII(Output.ToString, True, False, 16)
@@ -1200,7 +1200,7 @@ Module Communications
             If Data.Length > 1 Then
                 Output = New System.Text.StringBuilder
                 Output.Append(CommandWriteHeader)
-                Output.Append(CalulateAddress(Address, Data.Length \ 2))
+                Output.Append(CalculateAddress(Address, Data.Length \ 2))
                 Output.Append(Data)
                 Output.Append(CheckSumValue(Output.ToString))
                 Return InterfaceCable.CommandASCII(Output.ToString, True, False, 16)
@@ -1246,7 +1246,7 @@ Module Communications
     ''' with 61 gives 000208003D. Addresses are zero-padded to eight characters, and longer ones
     ''' pass unchanged.
     ''' </summary>
-    Private Function CalulateAddress(ByVal Address As String, ByVal ReadBytes As String) As String
+    Private Function CalculateAddress(ByVal Address As String, ByVal ReadBytes As String) As String
 
         Try
             If ReadBytes.Length = 0 Or ReadBytes = "" Then

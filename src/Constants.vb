@@ -20,7 +20,7 @@ Module Constants
 #Region "General TC Stuff"
 
     Public Const Add As Byte = 1
-    Public Const Substract As Byte = 0
+    Public Const Subtract As Byte = 0
 
 #End Region
 
@@ -77,7 +77,7 @@ Module Constants
 
     End Structure
 
-    Public Sub ConsantSettingsInit()
+    Public Sub ConstantSettingsInit()
 
         Try
 

@@ -49,7 +49,7 @@ Module Logging
     ''' </summary>
     Public STFLogByte(3612885) As Byte
     Public STFLog(1806442) As UInt16
-    Public STFPostion As UInteger
+    Public STFPosition As UInteger
 
 
     Public Sub Log_Message(ByRef Message As String)
@@ -95,7 +95,7 @@ Module Logging
 
             FS_BinaryWriter.Close()
 
-            STFPostion = 0
+            STFPosition = 0
             ' These are the byte offsets in STFLogByte where each channel's samples begin. Index 0
             ' is never used by Log_STFAddress, because its loop starts at 1.
             STFAddressArray(0) = 0
@@ -152,20 +152,20 @@ Module Logging
             STF_LogLoaded = Log_STFAddressInit()
             STF_LogInitialised = True
         End If
-        If STF_LogLoaded = False Or STFPostion >= 120000 Then Return
+        If STF_LogLoaded = False Or STFPosition >= 120000 Then Return
 
         Try
 
             ' Channel n is read from the hex text at characters n*4 to n*4+3, so Message needs at
             ' least 120 characters. For example, "1A2B" is stored as 0x1A followed by 0x2B. If
             ' Message is shorter, the exception is logged after the earlier channels are written,
-            ' and STFPostion is not advanced.
+            ' and STFPosition is not advanced.
             ReceivedAddress = 1
             Do Until ReceivedAddress > 29
                 ReceivedBytes(0) = Convert.ToByte(Message.Substring(ReceivedAddress * 4, 2), 16)
                 ReceivedBytes(1) = Convert.ToByte(Message.Substring(ReceivedAddress * 4 + 2, 2), 16)
 
-                STF_LogOffset = STFAddressArray(ReceivedAddress) + STFPostion
+                STF_LogOffset = STFAddressArray(ReceivedAddress) + STFPosition
                 STFLogByte(STF_LogOffset) = ReceivedBytes(0)
                 STFLogByte(STF_LogOffset + 1) = ReceivedBytes(1)
                 ' Integer division, so a channel that starts at an odd offset still gives each
@@ -177,9 +177,9 @@ Module Logging
 
             Loop
 
-            ' Each sample takes 2 bytes in every channel region. Example: channel 3 at STFPostion
+            ' Each sample takes 2 bytes in every channel region. Example: channel 3 at STFPosition
             ' 4 writes to 242338 and 242339.
-            STFPostion = STFPostion + 2
+            STFPosition = STFPosition + 2
 
         Catch ex As Exception
             Log_Message("E     Log_RealtimeData Exception Error - " & ex.ToString)
@@ -291,7 +291,7 @@ Module Logging
         Dim ActiveMap As UInteger
         Dim WheelSpeed As UInteger
         Dim FrontLambdaCorrection As UInteger
-        Dim RearLambdaCorrcection As UInteger
+        Dim RearLambdaCorrection As UInteger
         Dim EngineRevCount As UInteger
         Dim LapCount As UInteger
         Dim LapTime As UInteger

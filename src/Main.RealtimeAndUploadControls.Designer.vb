@@ -61,7 +61,7 @@ Partial Class Main
     Friend WithEvents KryptonLabel35 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents Offset_Phase_Up_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents Offset_Phase_Down_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents Offset_Saprk_Up_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Offset_Spark_Up_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents Offset_Spark_Down_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents Offset_Fuel_Up_Button As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents Offset_Fuel_Down_Button As ComponentFactory.Krypton.Toolkit.KryptonButton

@@ -256,7 +256,7 @@ Partial Class Main
         '
         Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonRadioButton1)
         Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonRadioButton2)
-        Me.KryptonGroupBox10.Panel.Controls.Add(Me.ST_RelatimeLogToFile_CheckBox)
+        Me.KryptonGroupBox10.Panel.Controls.Add(Me.ST_RealtimeLogToFile_CheckBox)
         Me.KryptonGroupBox10.Panel.Controls.Add(Me.ST_RealtimeRefreshRate_TextBox)
         Me.KryptonGroupBox10.Panel.Controls.Add(Me.KryptonLabel28)
         Me.KryptonGroupBox10.Size = New System.Drawing.Size(247, 175)
@@ -298,22 +298,22 @@ Partial Class Main
         Me.KryptonRadioButton2.Values.Text = "Log To Text File"
         Me.KryptonRadioButton2.Visible = False
         '
-        'ST_RelatimeLogToFile_CheckBox
+        'ST_RealtimeLogToFile_CheckBox
         '
-        Me.ST_RelatimeLogToFile_CheckBox.Checked = My.MySettings.Default.RealtimeLogToFile
-        Me.ST_RelatimeLogToFile_CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "RealtimeLogToFile", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.ST_RelatimeLogToFile_CheckBox.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
-        Me.ST_RelatimeLogToFile_CheckBox.Location = New System.Drawing.Point(63, 36)
-        Me.ST_RelatimeLogToFile_CheckBox.Name = "ST_RelatimeLogToFile_CheckBox"
-        Me.ST_RelatimeLogToFile_CheckBox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.ST_RelatimeLogToFile_CheckBox.Size = New System.Drawing.Size(177, 23)
-        Me.ST_RelatimeLogToFile_CheckBox.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.ST_RelatimeLogToFile_CheckBox.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ST_RelatimeLogToFile_CheckBox.TabIndex = 341
-        Me.ST_RelatimeLogToFile_CheckBox.TabStop = False
-        Me.ST_RelatimeLogToFile_CheckBox.Text = "Log Realtime To File"
-        Me.ST_RelatimeLogToFile_CheckBox.Values.Text = "Log Realtime To File"
-        Me.ST_RelatimeLogToFile_CheckBox.Visible = False
+        Me.ST_RealtimeLogToFile_CheckBox.Checked = My.MySettings.Default.RealtimeLogToFile
+        Me.ST_RealtimeLogToFile_CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "RealtimeLogToFile", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ST_RealtimeLogToFile_CheckBox.LabelStyle = ComponentFactory.Krypton.Toolkit.LabelStyle.NormalControl
+        Me.ST_RealtimeLogToFile_CheckBox.Location = New System.Drawing.Point(63, 36)
+        Me.ST_RealtimeLogToFile_CheckBox.Name = "ST_RealtimeLogToFile_CheckBox"
+        Me.ST_RealtimeLogToFile_CheckBox.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.ST_RealtimeLogToFile_CheckBox.Size = New System.Drawing.Size(177, 23)
+        Me.ST_RealtimeLogToFile_CheckBox.StateCommon.ShortText.Color1 = System.Drawing.Color.DimGray
+        Me.ST_RealtimeLogToFile_CheckBox.StateCommon.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ST_RealtimeLogToFile_CheckBox.TabIndex = 341
+        Me.ST_RealtimeLogToFile_CheckBox.TabStop = False
+        Me.ST_RealtimeLogToFile_CheckBox.Text = "Log Realtime To File"
+        Me.ST_RealtimeLogToFile_CheckBox.Values.Text = "Log Realtime To File"
+        Me.ST_RealtimeLogToFile_CheckBox.Visible = False
         '
         'ST_RealtimeRefreshRate_TextBox
         '

@@ -56,9 +56,9 @@ Partial Public Class Main
                 ST_SoftwareVer_Text.Text = BP_SoftwareVersion
                 ST_AutoUpdate_Checkbox.Checked = My.Settings.CheckForUpdate
 
-                ST_RelatimeLogToFile_CheckBox.Checked = My.Settings.RealtimeLogToFile
+                ST_RealtimeLogToFile_CheckBox.Checked = My.Settings.RealtimeLogToFile
                 'Set Constant Settings
-                Constants.ConsantSettingsInit()
+                Constants.ConstantSettingsInit()
             Else
                 Me.Close()
             End If
@@ -76,15 +76,15 @@ Partial Public Class Main
         Try
             ' Check required files are in the software directory
             If File.Exists(Software_Path & Required_ComponentFactory) = False Then
-                MsgBox(BP_Software_ErrorrMsg & Required_ComponentFactory, MsgBoxStyle.Critical, "XV Tuner Error")
+                MsgBox(BP_Software_ErrorMsg & Required_ComponentFactory, MsgBoxStyle.Critical, "XV Tuner Error")
                 Return False
             End If
             If File.Exists(Software_Path & Required_FTChipID) = False Then
-                MsgBox(BP_Software_ErrorrMsg & Required_FTChipID, MsgBoxStyle.Critical, "XV Tuner Error")
+                MsgBox(BP_Software_ErrorMsg & Required_FTChipID, MsgBoxStyle.Critical, "XV Tuner Error")
                 Return False
             End If
             If File.Exists(Software_Path & Required_FTChipIDNet) = False Then
-                MsgBox(BP_Software_ErrorrMsg & Required_FTChipIDNet, MsgBoxStyle.Critical, "XV Tuner Error")
+                MsgBox(BP_Software_ErrorMsg & Required_FTChipIDNet, MsgBoxStyle.Critical, "XV Tuner Error")
                 Return False
             End If
             ' If log files folder is not there then create it
@@ -92,11 +92,11 @@ Partial Public Class Main
                 Directory.CreateDirectory(MyDoc_Directory & Required_LogFiles)
             End If
             If Directory.Exists(MyDoc_Directory & Required_Maps) = False Then
-                MsgBox(BP_Software_ErrorrMsg & Required_Maps, MsgBoxStyle.Critical, "XV Tuner Error")
+                MsgBox(BP_Software_ErrorMsg & Required_Maps, MsgBoxStyle.Critical, "XV Tuner Error")
                 Return False
             End If
             If Directory.Exists(Software_Path & Required_Resources) = False Then
-                MsgBox(BP_Software_ErrorrMsg & Required_Resources, MsgBoxStyle.Critical, "XV Tuner Error")
+                MsgBox(BP_Software_ErrorMsg & Required_Resources, MsgBoxStyle.Critical, "XV Tuner Error")
                 Return False
             End If
 
@@ -155,12 +155,12 @@ Partial Public Class Main
 
     Private Sub BP_Page_MoveToActive(ByVal PageNumber As Byte)
         Try
-            'First : Move all the headers back the storage positons
-            BikeInfo_Header.Location = BP_Header_Storage_Positon
-            RealTime_Header.Location = BP_Header_Storage_Positon
-            TuneConstant_Header.Location = BP_Header_Storage_Positon
-            MapUploader_Header.Location = BP_Header_Storage_Positon
-            Settings_Header.Location = BP_Header_Storage_Positon
+            'First : Move all the headers back to the storage positions
+            BikeInfo_Header.Location = BP_Header_Storage_Position
+            RealTime_Header.Location = BP_Header_Storage_Position
+            TuneConstant_Header.Location = BP_Header_Storage_Position
+            MapUploader_Header.Location = BP_Header_Storage_Position
+            Settings_Header.Location = BP_Header_Storage_Position
             BP_ActivePage = PageNumber
 
             ' BP_ActivePage is already set to the number passed in. For a number outside 1 to 5,
@@ -169,17 +169,17 @@ Partial Public Class Main
             Select Case PageNumber
             '*********************************************************************************************
                 Case 1 'Bike Info - Button1 Was Clicked So Set Active Page To 1 And Move Header Position
-                    BikeInfo_Header.Location = BP_Header_Active_Positon
+                    BikeInfo_Header.Location = BP_Header_Active_Position
                 Case 2 'Realtime - Button2 Was Clicked So Set Active Page To 2 And Move Header Position
-                    RealTime_Header.Location = BP_Header_Active_Positon
+                    RealTime_Header.Location = BP_Header_Active_Position
                 Case 3 'Tune Constant - Button3 Was Clicked So Set Active Page To 3 And Move Header Position
-                    TuneConstant_Header.Location = BP_Header_Active_Positon
+                    TuneConstant_Header.Location = BP_Header_Active_Position
                 Case 4 'Map Uploader - Button4 Was Clicked So Set Active Page To 4 And Move Header Position
-                    MapUploader_Header.Location = BP_Header_Active_Positon
+                    MapUploader_Header.Location = BP_Header_Active_Position
                 Case 5 'Settings - Button5 Was Clicked So Set Active Page To 5 And Move Header Position
-                    Settings_Header.Location = BP_Header_Active_Positon
+                    Settings_Header.Location = BP_Header_Active_Position
                 Case Else
-                    BikeInfo_Header.Location = BP_Header_Active_Positon
+                    BikeInfo_Header.Location = BP_Header_Active_Position
             End Select
         Catch ex As Exception
             MsgBox("Required File Not Found Program Cannot Start" & vbNewLine _

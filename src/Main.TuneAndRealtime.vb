@@ -309,7 +309,7 @@ Partial Public Class Main
     ''' </summary>
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
-    Private Sub Offset_Saprk_Up_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Saprk_Up_Button.Click
+    Private Sub Offset_Spark_Up_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Spark_Up_Button.Click
         TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(2, 1), 2)
     End Sub
 

@@ -311,7 +311,7 @@ Partial Class Main
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.KryptonLabel6)
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_FrontSpark_Label)
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.KryptonLabel8)
-        Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_Saprk_Up_Button)
+        Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_Spark_Up_Button)
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_Spark_Down_Button)
         Me.KryptonGroupBox7.Size = New System.Drawing.Size(247, 173)
         CType(Me.KryptonGroupBox7.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
@@ -402,30 +402,30 @@ Partial Class Main
         Me.KryptonLabel8.TabStop = False
         Me.KryptonLabel8.Values.Text = "Front"
         '
-        'Offset_Saprk_Up_Button
+        'Offset_Spark_Up_Button
         '
-        Me.Offset_Saprk_Up_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
-        Me.Offset_Saprk_Up_Button.Location = New System.Drawing.Point(5, 63)
-        Me.Offset_Saprk_Up_Button.Name = "Offset_Saprk_Up_Button"
-        Me.Offset_Saprk_Up_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
-        Me.Offset_Saprk_Up_Button.Size = New System.Drawing.Size(151, 36)
-        Me.Offset_Saprk_Up_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Saprk_Up_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Spark_Up_Button.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.Cluster
+        Me.Offset_Spark_Up_Button.Location = New System.Drawing.Point(5, 63)
+        Me.Offset_Spark_Up_Button.Name = "Offset_Spark_Up_Button"
+        Me.Offset_Spark_Up_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
+        Me.Offset_Spark_Up_Button.Size = New System.Drawing.Size(151, 36)
+        Me.Offset_Spark_Up_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
+        Me.Offset_Spark_Up_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
-        Me.Offset_Saprk_Up_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
-        Me.Offset_Saprk_Up_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Offset_Saprk_Up_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
-        Me.Offset_Saprk_Up_Button.StateCommon.Content.ShortText.TextV = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
-        Me.Offset_Saprk_Up_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
-        Me.Offset_Saprk_Up_Button.StateNormal.Back.Color2 = System.Drawing.Color.Silver
-        Me.Offset_Saprk_Up_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
-        Me.Offset_Saprk_Up_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.Offset_Saprk_Up_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
-        Me.Offset_Saprk_Up_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
-        Me.Offset_Saprk_Up_Button.TabIndex = 86
-        Me.Offset_Saprk_Up_Button.TabStop = False
-        Me.Offset_Saprk_Up_Button.Values.Text = "Increase"
+        Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
+        Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
+        Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.TextV = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
+        Me.Offset_Spark_Up_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
+        Me.Offset_Spark_Up_Button.StateNormal.Back.Color2 = System.Drawing.Color.Silver
+        Me.Offset_Spark_Up_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
+        Me.Offset_Spark_Up_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
+        Me.Offset_Spark_Up_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
+        Me.Offset_Spark_Up_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
+        Me.Offset_Spark_Up_Button.TabIndex = 86
+        Me.Offset_Spark_Up_Button.TabStop = False
+        Me.Offset_Spark_Up_Button.Values.Text = "Increase"
         '
         'Offset_Spark_Down_Button
         '

@@ -27,7 +27,7 @@ Partial Public Class Main
     Friend WithEvents KryptonLabel37 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents KryptonTextBox1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
     Friend WithEvents MU_ReadInfo_Text As ComponentFactory.Krypton.Toolkit.KryptonRichTextBox
-    Friend WithEvents ST_RelatimeLogToFile_CheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents ST_RealtimeLogToFile_CheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
 
 #Region "Variables"
     'Software Info
@@ -38,8 +38,8 @@ Partial Public Class Main
     ''' compiled. Code in another assembly keeps the old value until it is rebuilt.
     ''' </summary>
     Public Const BP_SoftwareBeta As Boolean = True
-    Private BP_Header_Active_Positon As Point
-    Private BP_Header_Storage_Positon As Point
+    Private BP_Header_Active_Position As Point
+    Private BP_Header_Storage_Position As Point
     Private BP_ScreenWidth As Integer
     Private BP_ScreenHeight As Integer
     Private BP_ProgramWidth As Integer
@@ -71,7 +71,7 @@ Partial Public Class Main
     ''' three lines. The text ends with "Error Code : ", so the code is expected to be added
     ''' straight after it.
     ''' </summary>
-    Private Const BP_Software_ErrorrMsg As String = "Required File Not Found Program Cannot Start" & Chr(13) & Chr(10) &
+    Private Const BP_Software_ErrorMsg As String = "Required File Not Found Program Cannot Start" & Chr(13) & Chr(10) &
         "Please Contact Fabrikam With The Error Code Below" & Chr(13) & Chr(10) &
         "Error Code : "
     'Map Uploader
@@ -132,8 +132,8 @@ Partial Public Class Main
         BP_SoftwareName = My.Application.Info.ProductName
         BP_SoftwareVersion = My.Application.Info.Version.ToString
         'The active page sits where the designer placed the Bike Info page, the others are stored outside the window
-        BP_Header_Active_Positon = BikeInfo_Header.Location
-        BP_Header_Storage_Positon = New Point(BikeInfo_Header.Right + BikeInfo_Header.Left, BikeInfo_Header.Top)
+        BP_Header_Active_Position = BikeInfo_Header.Location
+        BP_Header_Storage_Position = New Point(BikeInfo_Header.Right + BikeInfo_Header.Left, BikeInfo_Header.Top)
         'The window shows one page
         BP_WindowSize_Default = New Size(BikeInfo_Header.Right + BikeInfo_Header.Left, BikeInfo_Header.Bottom + BikeInfo_Header.Left)
         BP_ProgramWidthDefault = BP_WindowSize_Default.Width
