@@ -691,11 +691,11 @@ Module Communications
     Public Function TuneConstant_GetOffsetValues(ByRef Type As Byte) As String
         Select Case Type
             Case Constants.Fuel
-                Return ReadAddress("FFEC00", "2")
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Fuel, Constants.Command_TCOffset_Bytes)
             Case Constants.Spark
-                Return ReadAddress("FFEC02", "2")
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Spark, Constants.Command_TCOffset_Bytes)
             Case Constants.Phase
-                Return ReadAddress("FFEC04", "2")
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Phase, Constants.Command_TCOffset_Bytes)
             Case Else
                 Return "8080"
         End Select
@@ -715,7 +715,7 @@ Module Communications
         Try
             Select Case Type
                 Case Constants.Fuel
-                    ECUReply = ReadAddress("FFEC00", "2")
+                    ECUReply = ReadAddress(Constants.Command_TCOffsetAddress_Fuel, Constants.Command_TCOffset_Bytes)
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
@@ -745,13 +745,13 @@ Module Communications
                     End Select
                     ' Hex gives a single digit below 0x10, so this four-character write assumes
                     ' both values stay at 0x10 or above.
-                    WriteAddress("FFEC00", Hex(TempOffsetLeft) & Hex(TempOffsetRight))
+                    WriteAddress(Constants.Command_TCOffsetAddress_Fuel, Hex(TempOffsetLeft) & Hex(TempOffsetRight))
                     ' The returned value comes from a fresh read of the unit, not from the values
                     ' just computed.
-                    Return ReadAddress("FFEC00", "2")
+                    Return ReadAddress(Constants.Command_TCOffsetAddress_Fuel, Constants.Command_TCOffset_Bytes)
 
                 Case Constants.Spark
-                    ECUReply = ReadAddress("FFEC02", "2")
+                    ECUReply = ReadAddress(Constants.Command_TCOffsetAddress_Spark, Constants.Command_TCOffset_Bytes)
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
@@ -779,11 +779,11 @@ Module Communications
                         Case Else
                             TempOffsetRight = TempOffsetRight
                     End Select
-                    WriteAddress("FFEC02", Hex(TempOffsetLeft) & Hex(TempOffsetRight))
-                    Return ReadAddress("FFEC02", "2")
+                    WriteAddress(Constants.Command_TCOffsetAddress_Spark, Hex(TempOffsetLeft) & Hex(TempOffsetRight))
+                    Return ReadAddress(Constants.Command_TCOffsetAddress_Spark, Constants.Command_TCOffset_Bytes)
 
                 Case Constants.Phase
-                    ECUReply = ReadAddress("FFEC04", "2")
+                    ECUReply = ReadAddress(Constants.Command_TCOffsetAddress_Phase, Constants.Command_TCOffset_Bytes)
                     TempOffsetLeft = Convert.ToInt32(ECUReply.Substring(0, 2), 16)
                     TempOffsetRight = Convert.ToInt32(ECUReply.Substring(2, 2), 16)
 
@@ -811,8 +811,8 @@ Module Communications
                         Case Else
                             TempOffsetRight = TempOffsetRight
                     End Select
-                    WriteAddress("FFEC04", Hex(TempOffsetLeft) & Hex(TempOffsetRight))
-                    Return ReadAddress("FFEC04", "2")
+                    WriteAddress(Constants.Command_TCOffsetAddress_Phase, Hex(TempOffsetLeft) & Hex(TempOffsetRight))
+                    Return ReadAddress(Constants.Command_TCOffsetAddress_Phase, Constants.Command_TCOffset_Bytes)
                 Case Else
                     Return ""
             End Select
@@ -830,14 +830,14 @@ Module Communications
 
         Select Case Type
             Case Constants.Fuel
-                WriteAddress("FFEC00", Hex(Constants.Constant.TuningFuelOffset_Default) & Hex(Constants.Constant.TuningFuelOffset_Default))
-                Return ReadAddress("FFEC00", "2")
+                WriteAddress(Constants.Command_TCOffsetAddress_Fuel, Hex(Constants.Constant.TuningFuelOffset_Default) & Hex(Constants.Constant.TuningFuelOffset_Default))
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Fuel, Constants.Command_TCOffset_Bytes)
             Case Constants.Spark
-                WriteAddress("FFEC02", Hex(Constants.Constant.TuningSparkOffset_Default) & Hex(Constants.Constant.TuningSparkOffset_Default))
-                Return ReadAddress("FFEC02", "2")
+                WriteAddress(Constants.Command_TCOffsetAddress_Spark, Hex(Constants.Constant.TuningSparkOffset_Default) & Hex(Constants.Constant.TuningSparkOffset_Default))
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Spark, Constants.Command_TCOffset_Bytes)
             Case Constants.Phase
-                WriteAddress("FFEC04", Hex(Constants.Constant.TuningPhaseOffset_Default) & Hex(Constants.Constant.TuningPhaseOffset_Default))
-                Return ReadAddress("FFEC04", "2")
+                WriteAddress(Constants.Command_TCOffsetAddress_Phase, Hex(Constants.Constant.TuningPhaseOffset_Default) & Hex(Constants.Constant.TuningPhaseOffset_Default))
+                Return ReadAddress(Constants.Command_TCOffsetAddress_Phase, Constants.Command_TCOffset_Bytes)
             Case Else
                 Return ""
         End Select

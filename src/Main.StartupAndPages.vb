@@ -387,13 +387,13 @@ Partial Public Class Main
         Try
             ' Read the fuel, spark and phase offsets if they are not shown yet
             If Offset_FrontFuel_Label.Text = "" Or Offset_RearFuel_Label.Text = "" Then
-                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(1), 1)
+                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(Fuel), Fuel)
             End If
             If Offset_FrontSpark_Label.Text = "" Or Offset_RearSpark_Label.Text = "" Then
-                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(2), 2)
+                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(Spark), Spark)
             End If
             If Offset_FrontPhase_Label.Text = "" Or Offset_RearPhase_Label.Text = "" Then
-                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(3), 3)
+                TC_UpdateOffsetValues(Communications.TuneConstant_GetOffsetValues(Phase), Phase)
             End If
             ' Get The Current TPS
             If Communications.GetRawTPS() Then

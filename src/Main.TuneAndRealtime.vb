@@ -270,15 +270,15 @@ Partial Public Class Main
         ' A Type other than 1, 2 or 3 changes no label. There is no Try here, so a Data string
         ' shorter than four characters makes Substring throw to the calling handler.
         Select Case Type
-            Case 1
+            Case Fuel
                 ' Data carries the front value in its first two hex characters and the rear value
                 ' in the next two. For example, "0AF6" gives front 10 and rear 246.
                 Offset_FrontFuel_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(0, 2), 16), Constant.FuelAdjustmentStep, "%")
                 Offset_RearFuel_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(2, 2), 16), Constant.FuelAdjustmentStep, "%")
-            Case 2
+            Case Spark
                 Offset_FrontSpark_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(0, 2), 16), Constant.IgnitionAdjustmentStep, "°")
                 Offset_RearSpark_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(2, 2), 16), Constant.IgnitionAdjustmentStep, "°")
-            Case 3
+            Case Phase
                 Offset_FrontPhase_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(0, 2), 16), Constant.PhaseAdjustmentStep, "°")
                 Offset_RearPhase_Label.Text = TuneConstantScale(Convert.ToInt32(Data.Substring(2, 2), 16), Constant.PhaseAdjustmentStep, "°")
         End Select
@@ -292,7 +292,7 @@ Partial Public Class Main
     Private Sub Offset_Fuel_Up_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Fuel_Up_Button.Click
         ' The returned string is parsed as the new front and rear pair for the same type. It must
         ' hold at least four hex characters.
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(1, 1), 1)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Fuel, Add), Fuel)
     End Sub
 
     ''' <summary>
@@ -301,7 +301,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_Fuel_Down_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Fuel_Down_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(1, 0), 1)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Fuel, Subtract), Fuel)
     End Sub
 
     ''' <summary>
@@ -310,7 +310,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_Spark_Up_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Spark_Up_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(2, 1), 2)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Spark, Add), Spark)
     End Sub
 
     ''' <summary>
@@ -319,7 +319,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_Spark_Down_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Spark_Down_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(2, 0), 2)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Spark, Subtract), Spark)
     End Sub
 
     ''' <summary>
@@ -328,7 +328,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_Phase_Up_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Phase_Up_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(3, 1), 3)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Phase, Add), Phase)
     End Sub
 
     ''' <summary>
@@ -337,7 +337,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_Phase_Down_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_Phase_Down_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(3, 0), 3)
+        TC_UpdateOffsetValues(TuneConstant_AdjustTuneOffset(Phase, Subtract), Phase)
     End Sub
 
     ''' <summary>
@@ -347,7 +347,7 @@ Partial Public Class Main
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_FuelReset_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_FuelReset_Button.Click
         ' The reset result is shown in the same front/rear format as the adjust buttons.
-        TC_UpdateOffsetValues(TuneConstant_OffsetReset(CByte(1)), 1)
+        TC_UpdateOffsetValues(TuneConstant_OffsetReset(Fuel), Fuel)
     End Sub
 
     ''' <summary>
@@ -356,7 +356,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_SparkReset_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_SparkReset_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_OffsetReset(CByte(2)), 2)
+        TC_UpdateOffsetValues(TuneConstant_OffsetReset(Spark), Spark)
     End Sub
 
     ''' <summary>
@@ -365,7 +365,7 @@ Partial Public Class Main
     ''' <param name="sender">Source object.</param>
     ''' <param name="e">Arguments.</param>
     Private Sub Offset_PhaseReset_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Offset_PhaseReset_Button.Click
-        TC_UpdateOffsetValues(TuneConstant_OffsetReset(CByte(3)), 3)
+        TC_UpdateOffsetValues(TuneConstant_OffsetReset(Phase), Phase)
     End Sub
 
     ''' <summary>
