@@ -9,8 +9,6 @@ Module Encryption
 
             Dim IV As Byte() = {&H12, &H34, &H56, &H78, &H90, &HAB, &HCD, &HEF}
 
-            Dim rand As New Random()
-
             Dim Key = "KEY_PLACEHOLDER"
             Dim Key_Bytes() As Byte
             Dim Data_Bytes() As Byte
@@ -47,13 +45,10 @@ Module Encryption
 
             cs.Write(Data_Bytes, 0, Data_Bytes.Length)
             cs.FlushFinalBlock()
-            Dim encoding__1 = Encoding.[UTF8]
-
-            Return encoding__1.GetString(ms.ToArray())
+            Return Encoding.UTF8.GetString(ms.ToArray())
 
         Catch ex As Exception
-            Dim DBString = "E     DecryptMapFileException:" & ex.ToString
-            Log_Message(DBString)
+            Log_Message("E     DecryptMapFileException:" & ex.ToString)
             Return ""
         End Try
 

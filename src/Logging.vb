@@ -211,7 +211,6 @@ Module Logging
                 ' Static values persist across calls. The header is written only on the first call
                 ' that runs while RealtimeLogToFile is set.
                 Static Rewrite As Boolean = True
-                Static MsgTmestamp As String = ""
 
                 Dim LogMessageTimeStamp As New System.Text.StringBuilder
                 LogMessageTimeStamp.Length = 0
@@ -256,7 +255,6 @@ Module Logging
                                              "TP 16 Breakpoint" + vbTab + _
                                              "RPM 16 Breakpoint" + vbTab + _
                                              "TP Delta Breakpoint")
-                        MsgTmestamp = DateTime.Now.ToString("HH:mm:ss.fff")
                         Rewrite = False
                     End If
 

@@ -10,32 +10,32 @@ Partial Class Main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main))
         Me.BP_RealTime_Button.StateCheckedPressed.Back.Color1 = System.Drawing.Color.DarkGray
         Me.BP_RealTime_Button.StateCheckedPressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.BP_RealTime_Button.StateCheckedPressed.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.BP_RealTime_Button.StateCheckedPressed.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.BP_RealTime_Button.StateCheckedTracking.Back.Color1 = System.Drawing.Color.LightGray
         Me.BP_RealTime_Button.StateCheckedTracking.Back.Color2 = System.Drawing.Color.Silver
         Me.BP_RealTime_Button.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
         Me.BP_RealTime_Button.StateCommon.Border.Color2 = System.Drawing.Color.DimGray
-        Me.BP_RealTime_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.BP_RealTime_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.BP_RealTime_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.BP_RealTime_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BP_RealTime_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
         Me.BP_RealTime_Button.StateNormal.Back.Color2 = System.Drawing.Color.Silver
         Me.BP_RealTime_Button.StatePressed.Back.Color1 = System.Drawing.Color.DarkGray
         Me.BP_RealTime_Button.StatePressed.Back.Color2 = System.Drawing.Color.DimGray
-        Me.BP_RealTime_Button.StatePressed.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.BP_RealTime_Button.StatePressed.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.BP_RealTime_Button.StateTracking.Back.Color1 = System.Drawing.Color.LightGray
         Me.BP_RealTime_Button.StateTracking.Back.Color2 = System.Drawing.Color.Silver
         Me.BP_RealTime_Button.StateTracking.Border.Color1 = System.Drawing.Color.DimGray
         Me.BP_RealTime_Button.StateTracking.Border.Color2 = System.Drawing.Color.DimGray
-        Me.BP_RealTime_Button.StateTracking.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.BP_RealTime_Button.StateTracking.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.BP_RealTime_Button.TabIndex = 125
         Me.BP_RealTime_Button.TabStop = False
         Me.BP_RealTime_Button.Values.Text = "Realtime Data"

@@ -332,13 +332,11 @@ Partial Public Class Main
             BikeInfo_FuelOffset_Text.Text = TuneConstantScale(Corrections.InjectionOffset, Constant.FuelAdjustmentStep, "%")
 
         Catch ex As Exception
-            Dim msg As String = "E    Update_BikeInfo Exception Error - " & ex.ToString
-            Log_Message(msg)
+            Log_Message("E    Update_BikeInfo Exception Error - " & ex.ToString)
         End Try
     End Sub
 
     Private Sub Update_FaultCodes()
-        Dim msg As String
         Try
             'Update Fault Codes
             Faults_Text.Text = Info.FaultCodes
@@ -350,8 +348,7 @@ Partial Public Class Main
                 ClearFaults_Button.Enabled = True
             End If
         Catch ex As Exception
-            msg = "E    Update_FaultCodes Exception Error - " & ex.ToString
-            Log_Message(msg)
+            Log_Message("E    Update_FaultCodes Exception Error - " & ex.ToString)
         End Try
     End Sub
 
@@ -463,8 +460,7 @@ Partial Public Class Main
                 BP_Update_Status(BP_Status_CableFound)
             End If
         Catch ex As Exception
-            Dim msg As String = "E    TuneConstants_Tick Exception Error - " & ex.ToString
-            Log_Message(msg)
+            Log_Message("E    TuneConstants_Tick Exception Error - " & ex.ToString)
         End Try
     End Sub
 
@@ -477,8 +473,7 @@ Partial Public Class Main
             WheelSize_TextBox.Text = CStr(Info.WheelSize)
             WheelPulse_TextBox.Text = CStr(Info.WheelPulses)
         Catch ex As Exception
-            Dim msg As String = "E    UpdateConstantsScreen Exception Error - " & ex.ToString
-            Log_Message(msg)
+            Log_Message("E    UpdateConstantsScreen Exception Error - " & ex.ToString)
         End Try
     End Sub
 #End Region

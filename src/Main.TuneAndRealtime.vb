@@ -41,7 +41,7 @@ Partial Public Class Main
             Me.Refresh()
             ' A CO level outside IdleCO_Min..IdleCO_Max writes nothing, reads nothing back and
             ' gives no message. The other five values have no range check here.
-            If (COLevel >= CInt(Constant.IdleCO_Min) And COLevel <= CInt(Constant.IdleCO_Max)) Then
+            If (COLevel >= Constant.IdleCO_Min And COLevel <= Constant.IdleCO_Max) Then
                 Dim WheelPulsesHexString As String
 
                 WheelPulsesHexString = "00"
@@ -233,8 +233,8 @@ Partial Public Class Main
             Dim NewVal As Decimal = Info.WheelPulses + 1
             ' Caps the value at WheelPulse_Max, so pressing at the maximum rewrites the same
             ' value.
-            If (NewVal >= CInt(Constant.WheelPulse_Max)) Then
-                NewVal = CInt(Constant.WheelPulse_Max)
+            If (NewVal >= Constant.WheelPulse_Max) Then
+                NewVal = Constant.WheelPulse_Max
             End If
             SetConstants(Info.MinTPS, Info.MaxTPS, Corrections.COLevel, Info.WheelSize, NewVal, Corrections.InjectionOffset)
         Catch ex As Exception
@@ -252,8 +252,8 @@ Partial Public Class Main
             Dim NewVal As Decimal = Info.WheelPulses - 1
             ' Holds the value at WheelPulse_Min, so pressing at the minimum rewrites the same
             ' value.
-            If (NewVal < CInt(Constant.WheelPulse_Min)) Then
-                NewVal = CInt(Constant.WheelPulse_Min)
+            If (NewVal < Constant.WheelPulse_Min) Then
+                NewVal = Constant.WheelPulse_Min
             End If
             SetConstants(Info.MinTPS, Info.MaxTPS, Corrections.COLevel, Info.WheelSize, NewVal, Corrections.InjectionOffset)
         Catch ex As Exception
@@ -468,9 +468,7 @@ Partial Public Class Main
                 MU_ReadMap_Button.Enabled = False
             End If
         Catch ex As Exception
-            Dim MessageText As String
-            MessageText = "E    MU_MapUpload_Tick Exception Error - " & ex.ToString
-            Log_Message(MessageText)
+            Log_Message("E    MU_MapUpload_Tick Exception Error - " & ex.ToString)
         End Try
     End Sub
 End Class

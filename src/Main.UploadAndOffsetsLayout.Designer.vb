@@ -3,13 +3,13 @@ Partial Class Main
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart4()
-        CType(Me.KryptonGroupBox13.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox13.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox13.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox13.TabIndex = 323
         Me.KryptonGroupBox13.Text = "Map Info"
-        CType(Me.KryptonGroupBox13.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Map Info"
+        Me.KryptonGroupBox13.Values.Heading = "Map Info"
         '
         'MU_MapInfo_Text
         '
@@ -18,9 +18,9 @@ Partial Class Main
         Me.MU_MapInfo_Text.Size = New System.Drawing.Size(489, 58)
         Me.MU_MapInfo_Text.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
         Me.MU_MapInfo_Text.StateCommon.Border.Draw = ComponentFactory.Krypton.Toolkit.InheritBool.[False]
-        Me.MU_MapInfo_Text.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.MU_MapInfo_Text.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.MU_MapInfo_Text.StateCommon.Content.Color1 = System.Drawing.Color.DimGray
         Me.MU_MapInfo_Text.StateCommon.Content.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MU_MapInfo_Text.TabIndex = 0
@@ -40,16 +40,16 @@ Partial Class Main
         Me.KryptonGroupBox12.Panel.Controls.Add(Me.MU_VerifyMap_Button)
         Me.KryptonGroupBox12.Panel.Controls.Add(Me.MU_UploadMap_Button)
         Me.KryptonGroupBox12.Size = New System.Drawing.Size(502, 163)
-        CType(Me.KryptonGroupBox12.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox12.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color2 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox12.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.Color1 = System.Drawing.Color.DimGray
-        CType(Me.KryptonGroupBox12.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox12.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox12.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox12.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+        Me.KryptonGroupBox12.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox12.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox12.TabIndex = 322
         Me.KryptonGroupBox12.Text = "Write Map To ECU"
-        CType(Me.KryptonGroupBox12.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Write Map To ECU"
+        Me.KryptonGroupBox12.Values.Heading = "Write Map To ECU"
         '
         'MU_UploadInfo_Text
         '
@@ -79,9 +79,9 @@ Partial Class Main
         Me.MU_VerifyMap_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.MU_VerifyMap_Button.Size = New System.Drawing.Size(241, 25)
         Me.MU_VerifyMap_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_VerifyMap_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.MU_VerifyMap_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.MU_VerifyMap_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.MU_VerifyMap_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MU_VerifyMap_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
@@ -103,9 +103,9 @@ Partial Class Main
         Me.MU_UploadMap_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.MU_UploadMap_Button.Size = New System.Drawing.Size(241, 25)
         Me.MU_UploadMap_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.MU_UploadMap_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.MU_UploadMap_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.MU_UploadMap_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.MU_UploadMap_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MU_UploadMap_Button.StateNormal.Back.Color1 = System.Drawing.Color.Gainsboro
@@ -134,14 +134,14 @@ Partial Class Main
         Me.TuneConstant_Header.Panel.Controls.Add(Me.KryptonGroupBox1)
         Me.TuneConstant_Header.Panel.Controls.Add(Me.KryptonGroupBox9)
         Me.TuneConstant_Header.Size = New System.Drawing.Size(774, 389)
-        CType(Me.TuneConstant_Header.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.WhiteSmoke
-        CType(Me.TuneConstant_Header.StateCommon.HeaderPrimary, ComponentFactory.Krypton.Toolkit.PaletteTripleRedirect).Back.Color1 = System.Drawing.Color.Gainsboro
-        CType(Me.TuneConstant_Header.StateCommon.HeaderPrimary, ComponentFactory.Krypton.Toolkit.PaletteTripleRedirect).Back.Color2 = System.Drawing.Color.Silver
-        CType(Me.TuneConstant_Header.StateCommon.HeaderPrimary, ComponentFactory.Krypton.Toolkit.PaletteTripleRedirect).Content.ShortText.Color1 = System.Drawing.Color.DimGray
+        Me.TuneConstant_Header.StateCommon.Back.Color1 = System.Drawing.Color.WhiteSmoke
+        Me.TuneConstant_Header.StateCommon.HeaderPrimary.Back.Color1 = System.Drawing.Color.Gainsboro
+        Me.TuneConstant_Header.StateCommon.HeaderPrimary.Back.Color2 = System.Drawing.Color.Silver
+        Me.TuneConstant_Header.StateCommon.HeaderPrimary.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.TuneConstant_Header.TabIndex = 268
         Me.TuneConstant_Header.ValuesPrimary.Heading = "Tune Constants"
-        CType(Me.TuneConstant_Header.ValuesPrimary, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Image = Nothing
-        CType(Me.TuneConstant_Header.ValuesSecondary, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Description = "Tune Constants Status"
+        Me.TuneConstant_Header.ValuesPrimary.Image = Nothing
+        Me.TuneConstant_Header.ValuesSecondary.Description = "Tune Constants Status"
         Me.TuneConstant_Header.ValuesSecondary.Heading = ""
         '
         'KryptonGroupBox8
@@ -160,16 +160,16 @@ Partial Class Main
         Me.KryptonGroupBox8.Panel.Controls.Add(Me.Offset_Phase_Up_Button)
         Me.KryptonGroupBox8.Panel.Controls.Add(Me.Offset_Phase_Down_Button)
         Me.KryptonGroupBox8.Size = New System.Drawing.Size(247, 173)
-        CType(Me.KryptonGroupBox8.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox8.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color2 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox8.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.Color1 = System.Drawing.Color.DimGray
-        CType(Me.KryptonGroupBox8.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox8.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox8.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox8.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+        Me.KryptonGroupBox8.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox8.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox8.TabIndex = 93
         Me.KryptonGroupBox8.Text = "Injection Phase Offset"
-        CType(Me.KryptonGroupBox8.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Injection Phase Offset"
+        Me.KryptonGroupBox8.Values.Heading = "Injection Phase Offset"
         '
         'Offset_PhaseReset_Button
         '
@@ -179,9 +179,9 @@ Partial Class Main
         Me.Offset_PhaseReset_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_PhaseReset_Button.Size = New System.Drawing.Size(77, 76)
         Me.Offset_PhaseReset_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_PhaseReset_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_PhaseReset_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_PhaseReset_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_PhaseReset_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_PhaseReset_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -256,9 +256,9 @@ Partial Class Main
         Me.Offset_Phase_Up_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Phase_Up_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Phase_Up_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Phase_Up_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Phase_Up_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Phase_Up_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Phase_Up_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Phase_Up_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -281,9 +281,9 @@ Partial Class Main
         Me.Offset_Phase_Down_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Phase_Down_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Phase_Down_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Phase_Down_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Phase_Down_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Phase_Down_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Phase_Down_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Phase_Down_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -314,16 +314,16 @@ Partial Class Main
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_Spark_Up_Button)
         Me.KryptonGroupBox7.Panel.Controls.Add(Me.Offset_Spark_Down_Button)
         Me.KryptonGroupBox7.Size = New System.Drawing.Size(247, 173)
-        CType(Me.KryptonGroupBox7.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox7.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color2 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox7.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.Color1 = System.Drawing.Color.DimGray
-        CType(Me.KryptonGroupBox7.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox7.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox7.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox7.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+        Me.KryptonGroupBox7.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox7.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox7.TabIndex = 92
         Me.KryptonGroupBox7.Text = "Ignition Timing Offset"
-        CType(Me.KryptonGroupBox7.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Ignition Timing Offset"
+        Me.KryptonGroupBox7.Values.Heading = "Ignition Timing Offset"
         '
         'Offset_SparkReset_Button
         '
@@ -333,9 +333,9 @@ Partial Class Main
         Me.Offset_SparkReset_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_SparkReset_Button.Size = New System.Drawing.Size(77, 76)
         Me.Offset_SparkReset_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_SparkReset_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_SparkReset_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_SparkReset_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_SparkReset_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_SparkReset_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -410,9 +410,9 @@ Partial Class Main
         Me.Offset_Spark_Up_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Spark_Up_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Spark_Up_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Spark_Up_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Spark_Up_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Spark_Up_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -435,9 +435,9 @@ Partial Class Main
         Me.Offset_Spark_Down_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Spark_Down_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Spark_Down_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Spark_Down_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Spark_Down_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Spark_Down_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Spark_Down_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Spark_Down_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -468,16 +468,16 @@ Partial Class Main
         Me.KryptonGroupBox3.Panel.Controls.Add(Me.Offset_Fuel_Up_Button)
         Me.KryptonGroupBox3.Panel.Controls.Add(Me.Offset_Fuel_Down_Button)
         Me.KryptonGroupBox3.Size = New System.Drawing.Size(247, 173)
-        CType(Me.KryptonGroupBox3.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox3.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color2 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox3.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.Color1 = System.Drawing.Color.DimGray
-        CType(Me.KryptonGroupBox3.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox3.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox3.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox3.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+        Me.KryptonGroupBox3.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox3.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox3.TabIndex = 91
         Me.KryptonGroupBox3.Text = "Injection Quantity Offset"
-        CType(Me.KryptonGroupBox3.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Injection Quantity Offset"
+        Me.KryptonGroupBox3.Values.Heading = "Injection Quantity Offset"
         '
         'Offset_FuelReset_Button
         '
@@ -487,9 +487,9 @@ Partial Class Main
         Me.Offset_FuelReset_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_FuelReset_Button.Size = New System.Drawing.Size(77, 76)
         Me.Offset_FuelReset_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_FuelReset_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_FuelReset_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_FuelReset_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_FuelReset_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_FuelReset_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -564,9 +564,9 @@ Partial Class Main
         Me.Offset_Fuel_Up_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Fuel_Up_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Fuel_Up_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Fuel_Up_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Fuel_Up_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Fuel_Up_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Fuel_Up_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Fuel_Up_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -589,9 +589,9 @@ Partial Class Main
         Me.Offset_Fuel_Down_Button.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
         Me.Offset_Fuel_Down_Button.Size = New System.Drawing.Size(151, 36)
         Me.Offset_Fuel_Down_Button.StateCommon.Border.Color1 = System.Drawing.Color.Gray
-        Me.Offset_Fuel_Down_Button.StateCommon.Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.Offset_Fuel_Down_Button.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.Offset_Fuel_Down_Button.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.Offset_Fuel_Down_Button.StateCommon.Content.ShortText.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Offset_Fuel_Down_Button.StateCommon.Content.ShortText.TextH = ComponentFactory.Krypton.Toolkit.PaletteRelativeAlign.Center
@@ -623,16 +623,16 @@ Partial Class Main
         Me.KryptonGroupBox2.Panel.Controls.Add(Me.WheelSize_Increase_Button)
         Me.KryptonGroupBox2.Panel.Controls.Add(Me.WheelSize_Decrease_Button)
         Me.KryptonGroupBox2.Size = New System.Drawing.Size(247, 173)
-        CType(Me.KryptonGroupBox2.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color1 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox2.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Back.Color2 = System.Drawing.Color.Transparent
-        CType(Me.KryptonGroupBox2.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.Color1 = System.Drawing.Color.DimGray
-        CType(Me.KryptonGroupBox2.StateCommon, ComponentFactory.Krypton.Toolkit.PaletteDoubleRedirect).Border.DrawBorders = CType(CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
+        Me.KryptonGroupBox2.StateCommon.Back.Color1 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox2.StateCommon.Back.Color2 = System.Drawing.Color.Transparent
+        Me.KryptonGroupBox2.StateCommon.Border.Color1 = System.Drawing.Color.DimGray
+        Me.KryptonGroupBox2.StateCommon.Border.DrawBorders = CType((((ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Top Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Bottom) _
             Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Left) _
-            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
+            Or ComponentFactory.Krypton.Toolkit.PaletteDrawBorders.Right), ComponentFactory.Krypton.Toolkit.PaletteDrawBorders)
         Me.KryptonGroupBox2.StateCommon.Content.ShortText.Color1 = System.Drawing.Color.DimGray
         Me.KryptonGroupBox2.TabIndex = 90
         Me.KryptonGroupBox2.Text = "Speedometer Settings"
-        CType(Me.KryptonGroupBox2.Values, ComponentFactory.Krypton.Toolkit.HeaderValuesBase).Heading = "Speedometer Settings"
+        Me.KryptonGroupBox2.Values.Heading = "Speedometer Settings"
         '
         'WheelPulse_TextBox
         '
