@@ -939,8 +939,8 @@ Module Communications
     ''' </summary>
     Public Function ProcessRealtime(ByRef data As String) As Byte
 
-        Dim LocalCounter As Byte = 1
-        Dim EndLoc As Byte = 0
+        Dim AfterColon As Byte = 1
+        Dim ColonIndex As Byte = 0
 
 
         Try
@@ -950,43 +950,43 @@ Module Communications
             ' InStr is 1-based and gives 0 when there is no colon. The result is stored in a Byte,
             ' so a missing colon (-1) or a colon past index 255 overflows and ends in the Catch
             ' with 90.
-            EndLoc = InStr(data, ":") - 1
+            ColonIndex = InStr(data, ":") - 1
             ' Substring throws when fewer than 90 characters follow the colon, so a partial frame
             ' also ends in the Catch.
-            data = data.Substring(EndLoc, 90)
+            data = data.Substring(ColonIndex, 90)
             If data.StartsWith(":") = True Then
 
                 Realtime.RawData = data
-                Realtime.EngineRotationCount = Convert.ToUInt16(data.Substring(0 + LocalCounter, 4), 16)
-                Realtime.EngineRPM = Convert.ToUInt16(data.Substring(4 + LocalCounter, 4), 16)
-                Realtime.BarometricPressure = Convert.ToUInt16(data.Substring(8 + LocalCounter, 4), 16)
+                Realtime.EngineRotationCount = Convert.ToUInt16(data.Substring(0 + AfterColon, 4), 16)
+                Realtime.EngineRPM = Convert.ToUInt16(data.Substring(4 + AfterColon, 4), 16)
+                Realtime.BarometricPressure = Convert.ToUInt16(data.Substring(8 + AfterColon, 4), 16)
                 ' A raw value of 656 (0x0290) means no correction, and each step is 0.75, so
                 ' 0x02A0 = 672 gives 12.
-                Realtime.FrontLambdaCorrection = (((Convert.ToUInt16(data.Substring(12 + LocalCounter, 4), 16) - 656) * 0.75))
-                Realtime.RearLambdaCorrection = (((Convert.ToUInt16(data.Substring(16 + LocalCounter, 4), 16) - 656) * 0.75))
-                Realtime.FrontInjectionQuantity = Convert.ToUInt16(data.Substring(20 + LocalCounter, 4), 16)
-                Realtime.RearInjectionQuantity = Convert.ToUInt16(data.Substring(24 + LocalCounter, 4), 16)
+                Realtime.FrontLambdaCorrection = (((Convert.ToUInt16(data.Substring(12 + AfterColon, 4), 16) - 656) * 0.75))
+                Realtime.RearLambdaCorrection = (((Convert.ToUInt16(data.Substring(16 + AfterColon, 4), 16) - 656) * 0.75))
+                Realtime.FrontInjectionQuantity = Convert.ToUInt16(data.Substring(20 + AfterColon, 4), 16)
+                Realtime.RearInjectionQuantity = Convert.ToUInt16(data.Substring(24 + AfterColon, 4), 16)
                 ' Timing is signed. Convert.ToInt16 with base 16 reads FFF6 as -10, which gives
                 ' -1.0 degree.
-                Realtime.FrontIgnitionTiming = Convert.ToInt16(data.Substring(28 + LocalCounter, 4), 16) / 10
-                Realtime.RearIgnitionTiming = (Convert.ToInt16(data.Substring(32 + LocalCounter, 4), 16) / 10)
-                Realtime.FrontInjectionPhase = Convert.ToUInt16(data.Substring(36 + LocalCounter, 4), 16) / 10
-                Realtime.RearInjectionPhase = (Convert.ToUInt16(data.Substring(40 + LocalCounter, 4), 16) / 10)
+                Realtime.FrontIgnitionTiming = Convert.ToInt16(data.Substring(28 + AfterColon, 4), 16) / 10
+                Realtime.RearIgnitionTiming = (Convert.ToInt16(data.Substring(32 + AfterColon, 4), 16) / 10)
+                Realtime.FrontInjectionPhase = Convert.ToUInt16(data.Substring(36 + AfterColon, 4), 16) / 10
+                Realtime.RearInjectionPhase = (Convert.ToUInt16(data.Substring(40 + AfterColon, 4), 16) / 10)
                 ' 0xC8 = 200 gives 100.
-                Realtime.ThrottlePosition = (Convert.ToByte(data.Substring(44 + LocalCounter, 2), 16) / 2)
+                Realtime.ThrottlePosition = (Convert.ToByte(data.Substring(44 + AfterColon, 2), 16) / 2)
                 ' Both temperatures use 0.63 per step minus 30, so 0x50 = 80 gives 20.4.
-                Realtime.AirTemperature = (Convert.ToByte(data.Substring(46 + LocalCounter, 2), 16) * 0.63 - 30)
-                Realtime.EngineTemperature = (Convert.ToByte(data.Substring(48 + LocalCounter, 2), 16) * 0.63 - 30)
+                Realtime.AirTemperature = (Convert.ToByte(data.Substring(46 + AfterColon, 2), 16) * 0.63 - 30)
+                Realtime.EngineTemperature = (Convert.ToByte(data.Substring(48 + AfterColon, 2), 16) * 0.63 - 30)
                 ' 0xB4 = 180 gives 180 * 0.07 + 0.07 = 12.67.
-                Realtime.BatteryVoltage = (Convert.ToUInt32(data.Substring(50 + LocalCounter, 2), 16) * 0.07 + 0.06999999999999999)
+                Realtime.BatteryVoltage = (Convert.ToUInt32(data.Substring(50 + AfterColon, 2), 16) * 0.07 + 0.06999999999999999)
                 ' Both smoothed values read the same byte here. WRD frames overwrite them below
                 ' from separate bytes.
-                Realtime.LambdaFrontSmoothed = Convert.ToUInt32(data.Substring(52 + LocalCounter, 2), 16) / 100
-                Realtime.LambdaRearSmoothed = Convert.ToUInt32(data.Substring(52 + LocalCounter, 2), 16) / 100
-                Realtime.MapSwitch = Convert.ToByte(data.Substring(54 + LocalCounter, 2), 16)
+                Realtime.LambdaFrontSmoothed = Convert.ToUInt32(data.Substring(52 + AfterColon, 2), 16) / 100
+                Realtime.LambdaRearSmoothed = Convert.ToUInt32(data.Substring(52 + AfterColon, 2), 16) / 100
+                Realtime.MapSwitch = Convert.ToByte(data.Substring(54 + AfterColon, 2), 16)
                 ' Gear and map codes are stored as the decimal text of the byte, which the Select
                 ' Case blocks below match on.
-                Realtime.GearPosition = Convert.ToByte(data.Substring(72 + LocalCounter, 2), 16)
+                Realtime.GearPosition = Convert.ToByte(data.Substring(72 + AfterColon, 2), 16)
                 ' Only WRD frames carry the breakpoints, corrections, map and Pin22 fields decoded
                 ' in this block. For other firmware these fields keep their last values.
                 If Info.Firmware = "WRD" Then
@@ -995,98 +995,98 @@ Module Communications
                     ' hold places that have no source in this frame. The record has 31 entries,
                     ' 124 characters in all. Entry order fixes each field's position in the
                     ' record.
-                    Dim DummyFill As New System.Text.StringBuilder
-                    DummyFill.Append("0000")    'TPS Raw
-                    DummyFill.Append(data.Substring(4 + LocalCounter, 4))
-                    DummyFill.Append("00" & data.Substring(44 + LocalCounter, 2))
-                    DummyFill.Append(data.Substring(20 + LocalCounter, 4)) 'IFIQ
-                    DummyFill.Append(data.Substring(24 + LocalCounter, 4)) 'RFIQ
-                    DummyFill.Append(data.Substring(28 + LocalCounter, 4)) 'IIT
-                    DummyFill.Append(data.Substring(32 + LocalCounter, 4)) 'RIT
-                    DummyFill.Append(data.Substring(36 + LocalCounter, 4)) 'IIP
-                    DummyFill.Append(data.Substring(40 + LocalCounter, 4)) 'RIP
-                    DummyFill.Append("00" & data.Substring(52 + LocalCounter, 2)) 'GEAR
-                    DummyFill.Append("00" & data.Substring(54 + LocalCounter, 2)) 'MODE
-                    DummyFill.Append("00" & data.Substring(46 + LocalCounter, 2)) 'AT
-                    DummyFill.Append("00" & data.Substring(48 + LocalCounter, 2)) 'ET
+                    Dim STFRecord As New System.Text.StringBuilder
+                    STFRecord.Append("0000")    'TPS Raw
+                    STFRecord.Append(data.Substring(4 + AfterColon, 4))
+                    STFRecord.Append("00" & data.Substring(44 + AfterColon, 2))
+                    STFRecord.Append(data.Substring(20 + AfterColon, 4)) 'IFIQ
+                    STFRecord.Append(data.Substring(24 + AfterColon, 4)) 'RFIQ
+                    STFRecord.Append(data.Substring(28 + AfterColon, 4)) 'IIT
+                    STFRecord.Append(data.Substring(32 + AfterColon, 4)) 'RIT
+                    STFRecord.Append(data.Substring(36 + AfterColon, 4)) 'IIP
+                    STFRecord.Append(data.Substring(40 + AfterColon, 4)) 'RIP
+                    STFRecord.Append("00" & data.Substring(52 + AfterColon, 2)) 'GEAR
+                    STFRecord.Append("00" & data.Substring(54 + AfterColon, 2)) 'MODE
+                    STFRecord.Append("00" & data.Substring(46 + AfterColon, 2)) 'AT
+                    STFRecord.Append("00" & data.Substring(48 + AfterColon, 2)) 'ET
                     ' Takes only the first two characters of the four-character pressure field.
-                    DummyFill.Append("00" & data.Substring(8 + LocalCounter, 2)) 'BP
-                    DummyFill.Append("00" & data.Substring(50 + LocalCounter, 2)) 'BV
-                    DummyFill.Append("00" & data.Substring(72 + LocalCounter, 2)) 'POS
-                    DummyFill.Append("0000") 'PIN B8
-                    DummyFill.Append("0000") 'PIN 31B
-                    DummyFill.Append(data.Substring(12 + LocalCounter, 4))
-                    DummyFill.Append(data.Substring(16 + LocalCounter, 4))
-                    DummyFill.Append(data.Substring(0 + LocalCounter, 4))
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    DummyFill.Append("0000")
-                    Log_STFAddress(DummyFill.ToString)
-                    Realtime.LambdaFrontSmoothed = Convert.ToUInt16(data.Substring(52 + LocalCounter, 2), 16) / 100
-                    Realtime.LambdaRearSmoothed = Convert.ToUInt16(data.Substring(54 + LocalCounter, 2), 16) / 100
+                    STFRecord.Append("00" & data.Substring(8 + AfterColon, 2)) 'BP
+                    STFRecord.Append("00" & data.Substring(50 + AfterColon, 2)) 'BV
+                    STFRecord.Append("00" & data.Substring(72 + AfterColon, 2)) 'POS
+                    STFRecord.Append("0000") 'PIN B8
+                    STFRecord.Append("0000") 'PIN 31B
+                    STFRecord.Append(data.Substring(12 + AfterColon, 4))
+                    STFRecord.Append(data.Substring(16 + AfterColon, 4))
+                    STFRecord.Append(data.Substring(0 + AfterColon, 4))
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    STFRecord.Append("0000")
+                    Log_STFAddress(STFRecord.ToString)
+                    Realtime.LambdaFrontSmoothed = Convert.ToUInt16(data.Substring(52 + AfterColon, 2), 16) / 100
+                    Realtime.LambdaRearSmoothed = Convert.ToUInt16(data.Substring(54 + AfterColon, 2), 16) / 100
                     ' Any non-zero byte becomes True.
-                    Realtime.Pin22 = Convert.ToByte(data.Substring(56 + LocalCounter, 2), 16)
-                    Realtime.LambdaRaw = Convert.ToByte(data.Substring(58 + LocalCounter, 2), 16)
-                    CurrentBreakpoints.RPM32 = Convert.ToByte(data.Substring(60 + LocalCounter, 2), 16)
-                    CurrentBreakpoints.TP16 = Convert.ToByte(data.Substring(62 + LocalCounter, 2), 16)
-                    CurrentBreakpoints.RPM16 = Convert.ToByte(data.Substring(64 + LocalCounter, 2), 16)
-                    CurrentBreakpoints.TPDelta = Convert.ToByte(data.Substring(66 + LocalCounter, 2), 16)
-                    Realtime.COLevel = Convert.ToByte(data.Substring(68 + LocalCounter, 2), 16)
-                    Realtime.InjectionOffset = Convert.ToByte(data.Substring(70 + LocalCounter, 2), 16)
-                    Realtime.FrontInjectionQuantityCorrection = Convert.ToByte(data.Substring(74 + LocalCounter, 2), 16)
-                    Realtime.RearInjectionQuantityCorrection = Convert.ToByte(data.Substring(76 + LocalCounter, 2), 16)
-                    Realtime.FrontIgnitionTimingCorrection = Convert.ToByte(data.Substring(78 + LocalCounter, 2), 16)
-                    Realtime.RearIgnitionTimingCorrection = Convert.ToByte(data.Substring(80 + LocalCounter, 2), 16)
-                    Realtime.FrontInjectionPhaseCorrection = Convert.ToByte(data.Substring(82 + LocalCounter, 2), 16)
-                    Realtime.RearInjectionPhaseCorrection = Convert.ToByte(data.Substring(84 + LocalCounter, 2), 16)
-                    Realtime.CurrentMap = Convert.ToByte(data.Substring(86 + LocalCounter, 2), 16)
+                    Realtime.Pin22 = Convert.ToByte(data.Substring(56 + AfterColon, 2), 16)
+                    Realtime.LambdaRaw = Convert.ToByte(data.Substring(58 + AfterColon, 2), 16)
+                    CurrentBreakpoints.RPM32 = Convert.ToByte(data.Substring(60 + AfterColon, 2), 16)
+                    CurrentBreakpoints.TP16 = Convert.ToByte(data.Substring(62 + AfterColon, 2), 16)
+                    CurrentBreakpoints.RPM16 = Convert.ToByte(data.Substring(64 + AfterColon, 2), 16)
+                    CurrentBreakpoints.TPDelta = Convert.ToByte(data.Substring(66 + AfterColon, 2), 16)
+                    Realtime.COLevel = Convert.ToByte(data.Substring(68 + AfterColon, 2), 16)
+                    Realtime.InjectionOffset = Convert.ToByte(data.Substring(70 + AfterColon, 2), 16)
+                    Realtime.FrontInjectionQuantityCorrection = Convert.ToByte(data.Substring(74 + AfterColon, 2), 16)
+                    Realtime.RearInjectionQuantityCorrection = Convert.ToByte(data.Substring(76 + AfterColon, 2), 16)
+                    Realtime.FrontIgnitionTimingCorrection = Convert.ToByte(data.Substring(78 + AfterColon, 2), 16)
+                    Realtime.RearIgnitionTimingCorrection = Convert.ToByte(data.Substring(80 + AfterColon, 2), 16)
+                    Realtime.FrontInjectionPhaseCorrection = Convert.ToByte(data.Substring(82 + AfterColon, 2), 16)
+                    Realtime.RearInjectionPhaseCorrection = Convert.ToByte(data.Substring(84 + AfterColon, 2), 16)
+                    Realtime.CurrentMap = Convert.ToByte(data.Substring(86 + AfterColon, 2), 16)
                 End If
                 'Handle Logging
                 If RealtimeLogToFile Then
                     ' Logging runs before the map and gear codes are turned into text. Each row
                     ' therefore holds the raw gear number and, for WRD, the raw map number. Each
                     ' row also begins with a tab.
-                    Dim LocalString As New System.Text.StringBuilder
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.EngineRotationCount)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.EngineRPM)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.BarometricPressure)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.FrontInjectionQuantity)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.RearInjectionQuantity)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.FrontIgnitionTiming)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.RearIgnitionTiming)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.FrontInjectionPhase)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.RearInjectionPhase)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.ThrottlePosition)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.AirTemperature)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.EngineTemperature)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.CurrentMap)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.GearPosition)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.Pin22)
-                    LocalString.Append(DeLimiter)
-                    LocalString.Append(Realtime.BatteryVoltage)
-                    Log_RealtimeData(LocalString.ToString)
+                    Dim LogRow As New System.Text.StringBuilder
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.EngineRotationCount)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.EngineRPM)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.BarometricPressure)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.FrontInjectionQuantity)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.RearInjectionQuantity)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.FrontIgnitionTiming)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.RearIgnitionTiming)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.FrontInjectionPhase)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.RearInjectionPhase)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.ThrottlePosition)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.AirTemperature)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.EngineTemperature)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.CurrentMap)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.GearPosition)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.Pin22)
+                    LogRow.Append(DeLimiter)
+                    LogRow.Append(Realtime.BatteryVoltage)
+                    Log_RealtimeData(LogRow.ToString)
                 End If
                 ' WRD reports four map codes. Other firmware reports only a switch state, where
                 ' any non-zero value counts as Hard.
@@ -1128,10 +1128,10 @@ Module Communications
                     Case Else
                         Realtime.GearPosition = Realtime.GearPosition
                 End Select
-                Return EndLoc
+                Return ColonIndex
             Else
                 Log_Message("N     ProcessRealtime Baro Not Valid - Data = " & data)
-                Return EndLoc
+                Return ColonIndex
             End If
         Catch ex As Exception
             Log_Message("E     ProcessRealtimeException:" & ex.ToString & "Data = " & data)

@@ -18,7 +18,7 @@ Module Logging
     Public Required_Maps As String = "\XV Tuner\Maps\"
     Public Required_Resources As String = "Resources\"
 
-    Private XVTunerLogFile As String = "\XV Tuner\Maps\Firmware\XVTuner Base.stf"
+    Private STFBaseLogFile As String = "\XV Tuner\Maps\Firmware\XVTuner Base.stf"
 
     Public Const Software_FileName_DeBug As String = "DeBug.txt"
     ''' <summary>
@@ -68,7 +68,7 @@ Module Logging
 
     Public Function Log_STFAddressInit() As Boolean
         Try
-            Dim FS_XVTunerStreamRead As FileStream = New FileStream(MyDoc_Directory & XVTunerLogFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Dim FS_XVTunerStreamRead As FileStream = New FileStream(MyDoc_Directory & STFBaseLogFile, FileMode.Open, FileAccess.Read, FileShare.Read)
             Dim FS_XVTunerStreamWrite As FileStream = New FileStream(STFLogName, FileMode.Append, FileAccess.Write, FileShare.Read)
             Dim FS_BinaryReader As New BinaryReader(FS_XVTunerStreamRead)
             Dim FS_BinaryWriter As New BinaryWriter(FS_XVTunerStreamWrite)
@@ -142,7 +142,7 @@ Module Logging
         Static STF_LogLoaded As Boolean = False
         Dim ReceivedData As UInt16
         Dim ReceivedBytes(1) As Byte
-        Dim ReceivedAddress As Byte
+        Dim Channel As Byte
         Dim STF_LogOffset As UInteger
 
         ' The template is loaded only once, on the first sample received. When it could not be
@@ -160,12 +160,12 @@ Module Logging
             ' least 120 characters. For example, "1A2B" is stored as 0x1A followed by 0x2B. If
             ' Message is shorter, the exception is logged after the earlier channels are written,
             ' and STFPosition is not advanced.
-            ReceivedAddress = 1
-            Do Until ReceivedAddress > 29
-                ReceivedBytes(0) = Convert.ToByte(Message.Substring(ReceivedAddress * 4, 2), 16)
-                ReceivedBytes(1) = Convert.ToByte(Message.Substring(ReceivedAddress * 4 + 2, 2), 16)
+            Channel = 1
+            Do Until Channel > 29
+                ReceivedBytes(0) = Convert.ToByte(Message.Substring(Channel * 4, 2), 16)
+                ReceivedBytes(1) = Convert.ToByte(Message.Substring(Channel * 4 + 2, 2), 16)
 
-                STF_LogOffset = STFAddressArray(ReceivedAddress) + STFPosition
+                STF_LogOffset = STFAddressArray(Channel) + STFPosition
                 STFLogByte(STF_LogOffset) = ReceivedBytes(0)
                 STFLogByte(STF_LogOffset + 1) = ReceivedBytes(1)
                 ' Integer division, so a channel that starts at an odd offset still gives each
@@ -173,7 +173,7 @@ Module Logging
                 ReceivedData = ReceivedBytes(0) * 256 + ReceivedBytes(1)
                 STFLog(STF_LogOffset \ 2 + 1) = ReceivedData
 
-                ReceivedAddress += 1
+                Channel += 1
 
             Loop
 

@@ -135,16 +135,16 @@ Partial Public Class Main
 #Region " Parse Map Info "
 
     Private Function MU_ParseMapInfo(ByVal Map As String) As String
-        Dim TempMap As String
+        Dim ModelCode As String
         Dim MapVersion As String
         Try
 
             ' The first two chars select the model label, and the first five are shown as the
             ' version.
-            TempMap = Microsoft.VisualBasic.Left(Map, 2)
+            ModelCode = Microsoft.VisualBasic.Left(Map, 2)
             MapVersion = Microsoft.VisualBasic.Left(Map, 5)
 
-            Select Case TempMap
+            Select Case ModelCode
                 Case "14"
                     Return "SXV 4.5 - " & MapVersion
                 Case "15"
