@@ -525,7 +525,7 @@ Module Communications
             If ECUReply.Length > 0 Then
                 If ECUReply.EndsWith("BF") = True Then
                     ' The byte at characters 4-5 is used: 0xB4 = 180 gives 12.67, shown as 12.7.
-                    Realtime.BatteryVoltage = String.Format("{0:0.0}", Convert.ToInt32(ECUReply.Substring(4, 2), 16) * 0.07 + 0.06999999999999999)
+                    Realtime.BatteryVoltage = String.Format("{0:0.0}", Convert.ToInt32(ECUReply.Substring(4, 2), 16) * 0.07 + 0.07)
                     BatteryVolts = Realtime.BatteryVoltage
                 End If
                 Return True
@@ -978,7 +978,7 @@ Module Communications
                 Realtime.AirTemperature = (Convert.ToByte(data.Substring(46 + AfterColon, 2), 16) * 0.63 - 30)
                 Realtime.EngineTemperature = (Convert.ToByte(data.Substring(48 + AfterColon, 2), 16) * 0.63 - 30)
                 ' 0xB4 = 180 gives 180 * 0.07 + 0.07 = 12.67.
-                Realtime.BatteryVoltage = (Convert.ToUInt32(data.Substring(50 + AfterColon, 2), 16) * 0.07 + 0.06999999999999999)
+                Realtime.BatteryVoltage = (Convert.ToUInt32(data.Substring(50 + AfterColon, 2), 16) * 0.07 + 0.07)
                 ' Both smoothed values read the same byte here. WRD frames overwrite them below
                 ' from separate bytes.
                 Realtime.LambdaFrontSmoothed = Convert.ToUInt32(data.Substring(52 + AfterColon, 2), 16) / 100

@@ -76,12 +76,12 @@ Partial Public Class Main
 
     Private Sub MU_UploadMap_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MU_UploadMap_Button.Click
         Try
-            Dim [Continue] As Boolean = False
+            Dim Proceed As Boolean = False
 
             ' A reading of exactly 0 is treated as no reading, and the upload goes ahead without a
             ' warning.
             If Realtime.BatteryVoltage > 10.0 Or Realtime.BatteryVoltage = 0 Then
-                [Continue] = True
+                Proceed = True
             Else
                 ConfirmWindow_WarningText = "Battery Voltage Is Under 10v" & vbNewLine & _
                                             "Recommend You Connect Battery Charger Before Uploading"
@@ -93,14 +93,14 @@ Partial Public Class Main
                 ' the Cancel button reads "Proceed With Upload". A Cancel result therefore means
                 ' the user chose to go on with the upload.
                 If Confirmation.DialogResult = Windows.Forms.DialogResult.Cancel Then
-                    [Continue] = True
+                    Proceed = True
                 Else
-                    [Continue] = False
+                    Proceed = False
                 End If
 
             End If
 
-            If [Continue] Then
+            If Proceed Then
 
                 If MU_Upload_Start() Then
                     MapUploader_Upload()
