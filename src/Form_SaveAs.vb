@@ -3,11 +3,11 @@ Public Class Form_SaveAs
     ''' <summary>
     ''' The caller reads DialogResult to tell OK from Cancel.
     ''' </summary>
-    Private Sub Interface_OKButton_Click(sender As System.Object, e As System.EventArgs) Handles OK_Button.Click
+    Private Sub OK_Button_Click(sender As System.Object, e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub Interface_CancelButton_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
+    Private Sub Cancel_Button_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
